@@ -1,0 +1,262 @@
+Imports System.Xml.Linq
+Imports System.IO
+
+Public Class Form3
+
+    Private Nav As New MyDLL.RecordNav
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim A As String = TextBox7.Text
+        Dim B As String()
+        If CheckBox1.Checked = True Then
+            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + "<Passwords>" + vbCr + "<Type>Passwords</Type>" + vbCr
+        End If
+        If CheckBox2.Checked = True Then
+            B = New String() {Form1.RichTextBox2.Text, "<FlowDocument xmlns=", A, "http://schemas.microsoft.com/winfx/2006/xaml/presentation", A, ">" + vbCr}
+            Form1.RichTextBox2.Text = String.Concat(B)
+        End If
+
+
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Dim ID As String = TextBox6.Text
+        If CheckBox1.Checked = True Then
+            Dim doc As New XElement("Counter", New XElement("Count", ID))
+            Dim A As XElement = doc
+            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + A.ToString() + vbCr + "</Passwords>"
+        End If
+        If CheckBox2.Checked = True Then
+            Form1.RichTextBox2.Text = Form1.RichTextBox2.Text + "</FlowDocument>"
+        End If
+    End Sub
+
+    Private Sub WriteData()
+        Dim ID As Integer = CInt(TextBox6.Text)
+        Dim ServiceSite As String = TextBox1.Text
+        Dim UserN As String = TextBox2.Text
+        Dim Pass As String = TextBox3.Text
+        If CheckBox3.Checked = True Then
+            ID = ID + 1
+            TextBox6.Text = ID
+        End If
+        If CheckBox1.Checked = True Then
+            Dim doc As New XElement("Service", New XElement("Site", New XAttribute("id", ID), ServiceSite))
+            doc.Add((New XElement("Username", New XAttribute("id", ID), UserN)))
+            doc.Add((New XElement("Password", New XAttribute("id", ID), Pass)))
+            Dim A As XElement = doc
+            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + A.ToString() + vbCr
+        End If
+        If CheckBox2.Checked = True Then
+
+            Dim doc As New XElement("List", New XAttribute("FontFamily", "Arial"))
+            doc.Add((New XAttribute("FontSize", "11pt")))
+            doc.Add((New XElement("ListItem", New XElement("Paragraph", "ID:", ID))))
+            doc.Add((New XElement("ListItem", New XElement("Paragraph", "Service\Site:", ServiceSite))))
+            doc.Add((New XElement("ListItem", New XElement("Paragraph", "Username:", UserN))))
+            doc.Add((New XElement("ListItem", New XElement("Paragraph", "Password:", Pass))))
+            Dim A As XElement = doc
+            Form1.RichTextBox2.Text = Form1.RichTextBox2.Text + A.ToString() + vbCr
+
+        End If
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        WriteData()
+    End Sub
+
+    Private Sub LoadData()
+        Dim ID As String
+        Try
+            Me.Text = "Password Database - " + Form1.TextBox3.Text
+            ID = TextBox6.Text
+
+            Dim doc As XElement = XElement.Load(Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
+            Dim columns As XElement
+
+            columns = New XElement("Root", From el In doc.Elements("Service").Elements("Site") Where el.Attribute("id") = ID Select el)
+            Me.TextBox1.Text = columns
+
+            columns = New XElement("Root", From el In doc.Elements("Service").Elements("Username") Where el.Attribute("id") = ID Select el)
+            Me.TextBox2.Text = columns
+
+            columns = New XElement("Root", From el In doc.Elements("Service").Elements("Password") Where el.Attribute("id") = ID Select el)
+            Me.TextBox3.Text = columns
+            If CheckBox4.Checked = True Then
+                TextBox3.Text = "********"
+            End If
+
+            Dim C As XElement = New XElement("Root", From el In doc.Elements("Counter").Elements("Count") Select el)
+            Dim L As String = C
+
+            Label7.Text = "There are " + L + " record(s) in the XML file"
+
+        Catch ex As Exception
+            MsgBox("No file has been loaded.")
+        End Try
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        LoadData()
+
+    End Sub
+
+    Sub Transcribe()
+        Try
+            Dim i As Integer
+            While TextBox6.Text <> TextBox8.Text
+                CheckBox3.CheckState = CheckState.Unchecked
+                i = CInt(TextBox6.Text)
+                i += 1
+                TextBox6.Text = i
+                LoadData()
+                WriteData()
+            End While
+        Catch ex As Exception
+            MsgBox("Choose a proper range.")
+        End Try
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        Transcribe()
+    End Sub
+
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+
+        Nav.GoToFirst(TextBox6)
+        LoadData()
+    End Sub
+
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+
+        Nav.PrevRec(TextBox6)
+        LoadData()
+    End Sub
+
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
+
+        Nav.NextRec(TextBox6)
+        LoadData()
+    End Sub
+
+    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
+
+        Nav.GoToLast(TextBox6, Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
+        LoadData()
+    End Sub
+
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+
+        Try
+            Dim i As Integer
+            Form13.Show()
+            CheckBox3.CheckState = CheckState.Unchecked
+            TextBox6.Text = CInt(0)
+            i = CInt(TextBox6.Text)
+
+
+            Dim doc As XElement = XElement.Load(Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
+            Dim columns As XElement
+            columns = New XElement("Root", From el In doc.Elements("Counter").Elements("Count") Select el)
+            Dim RecordCount As Integer = columns
+            Dim A As String = TextBox7.Text
+            Form13.RichTextBox1.Text = Form13.RichTextBox1.Text + "<Passwords>" + vbCr + "<Type>Passwords</Type>" + vbCr
+
+            While i <> RecordCount
+                i += 1
+                TextBox6.Text = i
+                LoadData()
+
+                Dim ServiceSite As String = TextBox1.Text
+                Dim UserN As String = TextBox2.Text
+                Dim Pass As String = TextBox3.Text
+
+                Dim doc2 As New XElement("Service", New XAttribute("id", i), New XElement("Site", ServiceSite))
+                doc2.Add((New XElement("Username", UserN)))
+                doc2.Add((New XElement("Password", Pass)))
+                Dim B As XElement = doc2
+                Form13.RichTextBox1.Text = Form13.RichTextBox1.Text + B.ToString() + vbCr
+            End While
+            Dim ID2 As String = TextBox6.Text
+            If CheckBox1.Checked = True Then
+                Dim doc3 As New XElement("Counter", New XElement("Count", ID2))
+                Dim C As XElement = doc3
+                Form13.RichTextBox1.Text = Form13.RichTextBox1.Text + C.ToString() + vbCr + "</Passwords>"
+            End If
+        Catch ex As Exception
+            MsgBox("Processing Failed!")
+        End Try
+    End Sub
+
+    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
+        Dim A As Integer
+        CheckBox3.CheckState = CheckState.Unchecked
+        If CheckBox1.Checked = True Then
+            Dim doc As XElement = XElement.Load(Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
+            Dim columns As XElement
+            columns = New XElement("root", From el In doc.Elements("Counter").Elements("Count") Select el)
+            Dim F As String = columns
+            Form1.RichTextBox1.Clear()
+            TextBox6.Text = "0"
+            LoadData()
+            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + "<Passwords>" + vbCr + "<Type>Passwords</Type>" + vbCr
+            TextBox8.Text = F
+            Transcribe()
+            Dim P As String = TextBox6.Text
+            P = TextBox6.Text
+            A = CInt(P)
+            A = A + 1
+            P = CStr(A)
+            TextBox6.Text = P
+            LoadData()
+            WriteData()
+            Dim Str As String = TextBox6.Text
+            Dim doc2 As New XElement("Counter", New XElement("Count", Str))
+            Dim B As XElement = doc2
+            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + B.ToString() + vbCr + "</Passwords>"
+            Form1.Save()
+            Form1.Open()
+            Nav.GoToLast(TextBox6, Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
+            LoadData()
+        End If
+    End Sub
+
+    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
+        CheckBox3.CheckState = CheckState.Unchecked
+        If CheckBox1.Checked = True Then
+            Dim doc As XElement = XElement.Load(Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
+            Dim columns As XElement
+            columns = New XElement("root", From el In doc.Elements("Counter").Elements("Count") Select el)
+            Dim F As String = columns
+            Form1.RichTextBox1.Clear()
+            WriteData()
+            Dim A As Integer = CInt(TextBox6.Text)
+
+            My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\XMLO\temp.txt", Form1.RichTextBox1.Text, False)
+            Form1.RichTextBox1.Clear()
+            TextBox6.Text = "0"
+            LoadData()
+            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + "<Passwords>" + vbCr + "<Type>Passwords</Type>" + vbCr
+            TextBox8.Text = (CInt(A) - 1)
+            Transcribe()
+            Dim Text As String
+
+            Text = My.Computer.FileSystem.ReadAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\XMLO\temp.txt")
+            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + vbCr + Text
+            TextBox6.Text = A
+            TextBox8.Text = F
+            Transcribe()
+
+            Dim doc2 As New XElement("Counter", New XElement("Count", F))
+            Dim B As XElement = doc2
+            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + B.ToString() + vbCr + "</Passwords>"
+            Form1.Save()
+            Form1.Open()
+            TextBox6.Text = CStr(A)
+            LoadData()
+        End If
+
+
+    End Sub
+
+End Class

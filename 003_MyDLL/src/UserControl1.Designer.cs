@@ -1,0 +1,90 @@
+using Microsoft.VisualBasic.CompilerServices;
+
+namespace MyDLL
+{
+[DesignerGenerated]
+public class UserControl1 : System.Windows.Forms.UserControl
+{
+    [System.Diagnostics.DebuggerNonUserCode]
+    public UserControl1()
+    {
+        lock (__ENCList)
+        {
+            __ENCList.Add(new System.WeakReference(this));
+        }
+        this.InitializeComponent();
+    }
+
+    // UserControl overrides dispose to clean up the component list.
+    [System.Diagnostics.DebuggerNonUserCode]
+    protected override void Dispose(bool disposing)
+    {
+        try
+        {
+            if (disposing && components != null)
+            {
+                components.Dispose();
+            }
+        }
+        finally
+        {
+            base.Dispose(disposing);
+        }
+    }
+
+    // Required by the Windows Form Designer
+
+    // NOTE: the Windows Form Designer requires that it is preserved
+
+    // It can be modified using the Windows Form Designer.
+
+    // Do not modify it using the code editor.
+    [System.Diagnostics.DebuggerStepThrough]
+    private void InitializeComponent()
+    {
+        RichTextBox1 = new System.Windows.Forms.RichTextBox();
+        SuspendLayout();
+        // 
+        // RichTextBox1
+        // 
+        RichTextBox1.Font = new System.Drawing.Font("Lucida Console", 9.0f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
+        RichTextBox1.Location = new System.Drawing.Point(4, 6);
+        RichTextBox1.Name = "RichTextBox1";
+        RichTextBox1.Size = new System.Drawing.Size(488, 333);
+        RichTextBox1.TabIndex = 0;
+        RichTextBox1.Text = "";
+        // 
+        // UserControl1
+        // 
+        AutoScaleDimensions = new System.Drawing.SizeF(6.0F, 13.0F);
+        AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font;
+        Controls.Add(RichTextBox1);
+        Name = "UserControl1";
+        Size = new System.Drawing.Size(493, 340);
+        ResumeLayout(false);
+    }
+
+    private System.ComponentModel.IContainer components;
+
+    [System.Runtime.CompilerServices.AccessedThroughProperty("RichTextBox1")]
+    private System.Windows.Forms.RichTextBox _RichTextBox1;
+
+    internal virtual System.Windows.Forms.RichTextBox RichTextBox1
+    {
+        [System.Diagnostics.DebuggerNonUserCode]
+        get
+        {
+            return _RichTextBox1;
+        }
+
+        [System.Diagnostics.DebuggerNonUserCode]
+        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
+        set
+        {
+            _RichTextBox1 = value;
+        }
+    }
+
+    private static System.Collections.Generic.List<System.WeakReference> __ENCList = new System.Collections.Generic.List<System.WeakReference>();
+}
+}

@@ -1,0 +1,19 @@
+Imports System.IO
+Namespace MyDLL
+Public Class Utils
+
+    Public Function ReadAllText(ByVal file As String)
+        dim k =My.Computer.FileSystem.ReadAllText(file)
+        return k
+        
+    End Function
+    ''' <summary>
+    ''' With append False, any existing content of file is replaced by text.
+    ''' </summary>
+    Public Sub WriteAllText(ByVal file As String, ByVal text As String, ByVal append As Boolean)
+        My.Computer.FileSystem.WriteAllText(file,text,append)
+        
+    End Sub
+
+End Class
+End Namespace
