@@ -55,6 +55,26 @@ Public Class Contacts
     End Function
 
     ''' <summary>
+    ''' The Box versions append to an editor box, as the database forms append to Form1's editors.
+    ''' </summary>
+    Public Sub BeginFileXml(ByVal Box As RichTextBox)
+        Box.Text += BeginFileXml()
+    End Sub
+    Public Sub BeginFileXaml(ByVal Box As RichTextBox)
+        Box.Text += BeginFileXaml()
+    End Sub
+    Public Sub WriteDataXml(ByVal ID As Integer, ByVal PrevID As String, ByVal Name As String, ByVal Surname As String,
+                           ByVal Email1 As String, ByVal Email2 As String, ByVal Email3 As String, ByVal Title As String,
+                           ByVal Tel1 As String, ByVal Tel2 As String, ByVal Box As RichTextBox)
+        Box.Text += MakeDataXml(ID, PrevID, Name, Surname, Email1, Email2, Email3, Title, Tel1, Tel2).ToString & vbCr
+    End Sub
+    Public Sub WriteDataXaml(ByVal ID As Integer, ByVal PrevID As String, ByVal Name As String, ByVal Surname As String,
+                           ByVal Email1 As String, ByVal Email2 As String, ByVal Email3 As String, ByVal Title As String,
+                           ByVal Tel1 As String, ByVal Tel2 As String, ByVal Box As RichTextBox)
+        Box.Text += MakeDataXaml(ID, PrevID, Name, Surname, Email1, Email2, Email3, Title, Tel1, Tel2).ToString & vbCr
+    End Sub
+
+    ''' <summary>
     ''' Appends the current fields to Me.rtb as one Contact element under the given id. The local
     ''' rtb is the element, not the buffer.
     ''' </summary>
@@ -151,6 +171,12 @@ Public Class Contacts
         Dim rtb As String = "</FlowDocument>"
         Return rtb
     End Function
+    Public Sub EndFileXml(ByVal Box As RichTextBox, ByVal Count As String)
+        Box.Text += EndFileXml(Count)
+    End Sub
+    Public Sub EndFileXaml(ByVal Box As RichTextBox)
+        Box.Text += EndFileXaml()
+    End Sub
 
     ''' <summary>
     ''' Writes a file body with no records and a count of 0. rtb is appended to, not cleared.
@@ -176,6 +202,25 @@ Public Class Contacts
         Tel2 = LoadTel2(Me.ID, Me.Address)
         PrevID = LoadPrevID(Me.ID, Me.Address)
         Count = LoadCount(Me.Address)
+    End Sub
+
+    ''' <summary>
+    ''' Loads record ID into the given boxes and writes the record count to CountLabel.
+    ''' </summary>
+    Public Sub LoadData(ByVal ID As String, ByVal Address As String, ByVal Title As TextBox, ByVal Name As TextBox,
+                        ByVal Surname As TextBox, ByVal Email1 As TextBox, ByVal Email2 As TextBox, ByVal Email3 As TextBox,
+                        ByVal Tel1 As TextBox, ByVal Tel2 As TextBox, ByVal PrevID As TextBox, ByVal CountLabel As Label)
+        LoadData(ID, Address)
+        Title.Text = Me.Title
+        Name.Text = Me.Name
+        Surname.Text = Me.Surname
+        Email1.Text = Me.Email1
+        Email2.Text = Me.Email2
+        Email3.Text = Me.Email3
+        Tel1.Text = Me.Tel1
+        Tel2.Text = Me.Tel2
+        PrevID.Text = Me.PrevID
+        CountLabel.Text = "There are " & Me.Count & " record(s) in the XML file"
     End Sub
 
     ''' <summary>

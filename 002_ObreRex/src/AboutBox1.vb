@@ -1,0 +1,4 @@
+' Placeholder until the screen is written.
+Public Class AboutBox1
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,65 @@
+Imports System.Threading
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs a test body on its own STA thread, so each test gets fresh default form instances, and
+''' closes every message box the program raises, keeping its text in Messages.
+''' </summary>
+Public Module Ui
+    Public Messages As New List(Of String)
+    Public ReadOnly Docs As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments
+
+    Public Sub Run(ByVal body As Action)
+        Dim failure As Exception = Nothing
+        Messages.Clear()
+        Dim t As New Thread(Sub()
+                                Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+                                AddHandler timer.Tick, AddressOf CloseDialogs
+                                timer.Start()
+                                Try
+                                    body()
+                                Catch ex As Exception
+                                    failure = ex
+                                End Try
+                                timer.Stop()
+                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                    f.Dispose()
+                                Next
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString, failure)
+    End Sub
+
+    Private Sub CloseDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If f.GetType.Name = "MessageBoxForm" Then
+                Dim field = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Messages.Add(CStr(field.GetValue(f)))
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    ''' <summary>The program's own default instances, as Form1.Show() reaches them.</summary>
+    Friend ReadOnly Property Forms As ObreRex.My.MyProject.MyForms
+        Get
+            Return ObreRex.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Clicks a button or menu item the way a user does.</summary>
+    Public Sub Click(ByVal item As Object)
+        item.PerformClick()
+    End Sub
+
+    ''' <summary>Writes an options file so that Form1 starts with these choices and no message.</summary>
+    Public Sub Options(Optional ByVal Xml As String = "Checked", Optional ByVal Xaml As String = "Checked", Optional ByVal Formatting As String = "Unchecked", Optional ByVal Smtp As String = "")
+        Directory.CreateDirectory(Docs & "/XMLO")
+        Dim o = <Options><SO><XML><%= Xml %></XML><XAML><%= Xaml %></XAML><Formatting><%= Formatting %></Formatting></SO>
+                    <F><XML><%= Xml %></XML><XAML><%= Xaml %></XAML></F>
+                    <Email><SMTP><%= Smtp %></SMTP><Email>me@localhost</Email><Name>Me</Name></Email><Search><Location></Location></Search></Options>
+        File.WriteAllText(Docs & "/XMLO/XMLDB.xml", o.ToString)
+    End Sub
+End Module
