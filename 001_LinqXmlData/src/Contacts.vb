@@ -455,7 +455,7 @@ b
                                <b>Previous ID: </b>
                                <%= PrevID %><br/>
                                <b>Title: </b>
-                               <%= Title %><br/>
+                               <%= Me.Title %><br/>
                                <b>Name: </b>
                                <%= Name %><br/>
                                <b>Surname: </b>
