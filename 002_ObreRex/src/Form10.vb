@@ -503,6 +503,142 @@ b
         End Try
     End Sub
 
+    Public Sub DocLoadContacts()
+        ' MakeText builds the whole report, and shows its own message if the file cannot be read.
+        Dim ContactsClass As New LinqXmlData.Contacts
+        RichTextBox1.Text = ContactsClass.MakeText(Form1.TextBox7.Text & Form1.TextBox3.Text & ".xml")
+    End Sub
+
+    Public Sub DocLoadPasswords()
+        Try
+            Dim doc As XElement = XElement.Load(Form1.TextBox7.Text & Form1.TextBox3.Text & ".xml")
+            Dim counter = <Root><%= From el In doc.Elements("Counter").Elements("Count") Select el %></Root>
+            Dim xmlFinCount As Integer = counter
+
+            RichTextBox1.Clear()
+
+            Dim service = doc.Elements("Service")
+            For i As Integer = 1 To xmlFinCount
+                RichTextBox1.Text = RichTextBox1.Text & "ID: " & i & vbCr & _
+                    "Service\Site: " & DocField(service, "Site", i) & vbCr & _
+                    "Username: " & DocField(service, "Username", i) & vbCr & _
+                    "Password: " & DocField(service, "Password", i) & vbCr & vbCr
+            Next
+        Catch ex As Exception
+            MsgBox("No file has been loaded.")
+        End Try
+    End Sub
+
+    Public Sub DocLoadPetrol()
+        Try
+            Dim doc As XElement = XElement.Load(Form1.TextBox7.Text & Form1.TextBox3.Text & ".xml")
+            Dim counter = <Root><%= From el In doc.Elements("Counter").Elements("Count") Select el %></Root>
+            Dim xmlFinCount As Integer = counter
+
+            RichTextBox1.Clear()
+
+            Dim report = doc.Elements("Report")
+            For i As Integer = 1 To xmlFinCount
+                RichTextBox1.Text = RichTextBox1.Text & "ID: " & i & vbCr & _
+                    "Dat: " & DocField(report, "Dat", i) & vbCr & _
+                    "Kilometres: " & DocField(report, "Kilometres", i) & vbCr & _
+                    "Litres: " & DocField(report, "Litres", i) & vbCr & _
+                    "Cost: " & DocField(report, "Cost", i) & vbCr & vbCr
+            Next
+        Catch ex As Exception
+            MsgBox("No file has been loaded.")
+        End Try
+    End Sub
+
+    Public Sub DocLoadAccounting()
+        Try
+            Dim doc As XElement = XElement.Load(Form1.TextBox7.Text & Form1.TextBox3.Text & ".xml")
+            Dim counter = <Root><%= From el In doc.Elements("Counter").Elements("Count") Select el %></Root>
+            Dim xmlFinCount As Integer = counter
+
+            RichTextBox1.Clear()
+
+            Dim xmlOwner = <Root><%= From el In doc.Elements("Owner") Select el %></Root>
+            Dim owner As String = xmlOwner
+            RichTextBox1.Text = RichTextBox1.Text & "Owner: " & owner & vbCr & vbCr
+
+            Dim transaction = doc.Elements("Transaction")
+            For i As Integer = 1 To xmlFinCount
+                RichTextBox1.Text = RichTextBox1.Text & "ID: " & i & vbCr & _
+                    "Date of Transaction: " & DocField(transaction, "Dat", i) & vbCr & _
+                    "Type of Transaction: " & DocField(transaction, "Type", i) & vbCr & _
+                    "By whom: " & DocField(transaction, "Person", i) & vbCr & _
+                    "Money Added: " & DocField(transaction, "Add", i) & vbCr & _
+                    "Money Removed: " & DocField(transaction, "Remove", i) & vbCr & _
+                    "Balance: " & DocField(transaction, "Balance", i) & vbCr & vbCr
+            Next
+        Catch ex As Exception
+            MsgBox("No file has been loaded.")
+        End Try
+    End Sub
+
+    Public Sub DocLoadApps()
+        Try
+            Dim doc As XElement = XElement.Load(Form1.TextBox7.Text & Form1.TextBox3.Text & ".xml")
+            Dim counter = <Root><%= From el In doc.Elements("Counter").Elements("Count") Select el %></Root>
+            Dim xmlFinCount As Integer = counter
+
+            RichTextBox1.Clear()
+
+            ' Month and Year sit in the root's own Date element, not in the Date of each Day.
+            Dim xmlMonth = <Root><%= From el In doc.Elements("Date").Elements("Month") Select el %></Root>
+            Dim month As String = xmlMonth
+            Dim xmlYear = <Root><%= From el In doc.Elements("Date").Elements("Year") Select el %></Root>
+            Dim year As String = xmlYear
+            RichTextBox1.Text = RichTextBox1.Text & "Month: " & month & vbCr & "Year: " & year & vbCr & vbCr
+
+            Dim day = doc.Elements("Day")
+            Dim entries = day.Elements("Entries")
+            For i As Integer = 1 To xmlFinCount
+                RichTextBox1.Text = RichTextBox1.Text & "ID: " & i & vbCr & "Date: " & DocField(day, "Date", i) & vbCr
+                For n As Integer = 1 To 5
+                    RichTextBox1.Text = RichTextBox1.Text & "Tim" & n & ": " & DocField(entries, "Tim" & n, i) & vbCr & _
+                        "App" & n & ": " & DocField(entries, "App" & n, i) & vbCr
+                Next
+                RichTextBox1.Text = RichTextBox1.Text & vbCr
+            Next
+        Catch ex As Exception
+            MsgBox("No file has been loaded.")
+        End Try
+    End Sub
+
+    Public Sub DocLoadStock()
+        Try
+            Dim doc As XElement = XElement.Load(Form1.TextBox7.Text & Form1.TextBox3.Text & ".xml")
+            Dim counter = <Root><%= From el In doc.Elements("Counter").Elements("Count") Select el %></Root>
+            Dim xmlFinCount As Integer = counter
+
+            RichTextBox1.Clear()
+
+            Dim transaction = doc.Elements("Transaction")
+            For i As Integer = 1 To xmlFinCount
+                RichTextBox1.Text = RichTextBox1.Text & "ID: " & i & vbCr & _
+                    "Dat: " & DocField(transaction, "Dat", i) & vbCr & _
+                    "Item: " & DocField(transaction, "Item", i) & vbCr & _
+                    "Add: " & DocField(transaction, "Add", i) & vbCr & _
+                    "Remove: " & DocField(transaction, "Remove", i) & vbCr & _
+                    "Balance: " & DocField(transaction, "Balance", i) & vbCr & vbCr
+            Next
+        Catch ex As Exception
+            MsgBox("No file has been loaded.")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Joins the text of every field element of that name under the given records whose id is i,
+    ''' as the queries in DocLoadDocument do. No match gives an empty string.
+    ''' </summary>
+    Private Function DocField(ByVal records As IEnumerable(Of XElement), ByVal name As String, ByVal i As Integer) As String
+        Dim xfield = <Root><%= From el In records.Elements(name) Where CStr(el.Attribute("id")) = i.ToString Select el %></Root>
+        Dim field As String = xfield
+        Return field
+    End Function
+
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         RichTextBox1.Clear()
     End Sub
