@@ -200,6 +200,8 @@ Public Class Form2
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         Try
+            ' Auto ID is cleared so WriteData keeps RecInt and does not add one again.
+            CheckBox3.CheckState = CheckState.Unchecked
             Dim RecInt As Integer = CInt(TextBox6.Text)
             Dim RecWhole As String = TextBox12.Text
             Dim NumArray() As String = RecWhole.Split(",")
@@ -223,6 +225,7 @@ Public Class Form2
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         Try
+            CheckBox3.CheckState = CheckState.Unchecked
             Dim RecInt As Integer = CInt(TextBox6.Text)
             Dim RecRange As String = TextBox13.Text
             Dim NumArray() As String = RecRange.Split("-")
