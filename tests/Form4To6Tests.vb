@@ -19,7 +19,8 @@ Public Class Form4To6Tests
 
     ''' <summary>
     ''' Opens the form from Form1, writes two records with Auto ID, saves through File > Save,
-    ''' loads record 2, goes to the first and last records, then loads with no file.
+    ''' reopens it by its Type with File > Data Editor, loads record 2, goes to the first and last
+    ''' records, then loads with no file.
     ''' </summary>
     Private Sub WriteSaveLoad(ByVal launcher As Func(Of ObreRex.Form1, Button), ByVal form As Func(Of Form),
                               ByVal title As String, ByVal record As Func(Of Integer, String()))
@@ -55,6 +56,9 @@ Public Class Form4To6Tests
         f1.SaveToolStripMenuItem.PerformClick()
         Dim flow = XElement.Load(Ui.Docs & "/" & f1.TextBox2.Text & "/data.xaml")
         Assert.Equal(2, flow.Elements.Count(Function(el) el.Name.LocalName = "List"))
+        f.Hide()
+        f1.DataEditorToolStripMenuItem.PerformClick()
+        Assert.True(f.Visible)
 
         Fill(record(9))
         C("Button4").PerformClick()
