@@ -1,4 +1,19 @@
-' Placeholder until the screen is written.
-Public Class AboutBox1
-    Inherits System.Windows.Forms.Form
+''' <summary>
+''' Help > About. The texts come from the program's assembly attributes through
+''' My.Application.Info.
+''' </summary>
+Public NotInheritable Class AboutBox1
+
+    Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Text = "About " & My.Application.Info.Title
+        LabelProductName.Text = My.Application.Info.Title
+        LabelVersion.Text = "Version " & My.Application.Info.Version.ToString
+        LabelCopyright.Text = My.Application.Info.Copyright
+        TextBoxDescription.Text = My.Application.Info.Description
+    End Sub
+
+    Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
+        Me.Close()
+    End Sub
+
 End Class
