@@ -8,7 +8,7 @@ Public Class Form11
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         'Writes the data to the RichTextBox1. Data needs to be updated to the XML form
-        Dim XML1 As String = Form1.TextBox7.Text
+        Dim XML1 As String = TextBox7.Text
         Dim Month As String = ComboBox1.SelectedItem
         Dim Year As String = TextBox1.Text
 

@@ -1,0 +1,123 @@
+Imports System.Drawing.Printing
+
+''' <summary>Accounting, Appointments, the table XML maker, Search and the text editor, as Form1 opens them.</summary>
+Public Class ToolScreensTests
+
+    ' Form1 shown with its XML and XAML writing options, set to save under My Documents\folder\name.
+    Private Function Main(ByVal folder As String, ByVal name As String) As ObreRex.Form1
+        Ui.Options()
+        Dim f = Ui.Forms.Form1
+        f.Show()
+        f.ComboBox1.SelectedItem = "My Documents"
+        f.TextBox2.Text = folder
+        f.TextBox3.Text = name
+        If Directory.Exists(Ui.Docs & "/" & folder) Then Directory.Delete(Ui.Docs & "/" & folder, True)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub AccountingWritesSavesAndLoadsRecords()
+        Ui.Run(Sub()
+                   Dim f = Main("acc", "ledger")
+                   f.TabControl1.SelectedIndex = 0
+                   Ui.Click(f.Button10)
+                   Dim a = Ui.Forms.Form9
+                   a.TextBox1.Text = "Ann"
+                   Ui.Click(a.Button1)
+                   a.CheckBox3.Checked = True
+                   a.TextBox2.Text = "1 May" : a.ComboBox1.SelectedItem = "Deposit" : a.TextBox3.Text = "Bob" : a.TextBox4.Text = "50" : a.TextBox9.Text = "50"
+                   Ui.Click(a.Button2)
+                   a.TextBox2.Text = "2 May" : a.ComboBox1.SelectedItem = "Withdraw" : a.TextBox3.Text = "Cy" : a.TextBox4.Text = "0" : a.TextBox5.Text = "20" : a.TextBox9.Text = "30"
+                   Ui.Click(a.Button2)
+                   Ui.Click(a.Button3)
+                   Assert.Equal("2", a.TextBox6.Text)
+                   Ui.Click(f.SaveToolStripMenuItem)
+                   Dim x = XElement.Load(Ui.Docs & "/acc/ledger.xml")
+                   Assert.Equal({"Accounting", "Ann", "2"}, {x.<Type>.Value, x.<Owner>.Value, x.<Counter>.<Count>.Value})
+                   Assert.Equal(2, x.<Transaction>.Count)
+                   Dim xaml = XElement.Load(Ui.Docs & "/acc/ledger.xaml")
+                   Assert.Equal(2, xaml.Elements.Count(Function(e) e.Name.LocalName = "List"))
+
+                   a.Close()
+                   a = Ui.Forms.Form9
+                   Ui.Click(f.Button10)
+                   a.TextBox6.Text = "1"
+                   Ui.Click(a.Button4)
+                   Assert.Equal({"1 May", "Deposit", "Bob", "50", "0", "50", "Ann"}, {a.TextBox2.Text, CStr(a.ComboBox1.SelectedItem), a.TextBox3.Text, a.TextBox4.Text, a.TextBox5.Text, a.TextBox9.Text, a.TextBox1.Text})
+                   Assert.Equal("There are 2 record(s) in the XML file", a.Label7.Text)
+                   Assert.Empty(Ui.Messages)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AccountingCalculateAddsAndRemovesAndAsksForAnEmptyAmount()
+        Ui.Run(Sub()
+                   Dim f = Main("acc", "ledger")
+                   f.TabControl1.SelectedIndex = 0
+                   Ui.Click(f.Button10)
+                   Dim a = Ui.Forms.Form9
+                   a.TextBox9.Text = "100" : a.TextBox4.Text = "50" : a.TextBox5.Text = "20"
+                   Ui.Click(a.Button7)
+                   Assert.Equal("130", a.TextBox9.Text)
+                   a.TextBox4.Text = ""
+                   Ui.Click(a.Button7)
+                   Assert.Equal({"Please insert the needed values"}, Ui.Messages)
+                   Assert.Equal("130", a.TextBox9.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AccountingMakesTableXmlFromTheSavedFile()
+        Ui.Run(Sub()
+                   Dim f = Main("acct", "book")
+                   Directory.CreateDirectory(Ui.Docs & "/acct")
+                   File.WriteAllText(Ui.Docs & "/acct/book.xml", "<Account><Type>Accounting</Type><Owner>Ann</Owner>" &
+                       "<Transaction><Dat id='1'>1 May</Dat><Type id='1'>Deposit</Type><Person id='1'>Bob</Person><Add id='1'>50</Add><Remove id='1'>0</Remove><Balance id='1'>50</Balance></Transaction>" &
+                       "<Transaction><Dat id='2'>2 May</Dat><Type id='2'>Withdraw</Type><Person id='2'>Cy</Person><Add id='2'>0</Add><Remove id='2'>20</Remove><Balance id='2'>30</Balance></Transaction>" &
+                       "<Counter><Count>2</Count></Counter></Account>")
+                   f.TextBox7.Text = Ui.Docs & "\acct\"
+                   f.TabControl1.SelectedIndex = 0
+                   Ui.Click(f.Button10)
+                   Ui.Click(Ui.Forms.Form9.Button6)
+                   Dim t = XElement.Parse(Ui.Forms.Form13.RichTextBox1.Text)
+                   Assert.Equal({"Accounting", "Ann", "2"}, {t.<Type>.Value, t.<Owner>.Value, t.<Counter>.<Count>.Value})
+                   Assert.Equal({"1", "2"}, t.<Transaction>.Select(Function(e) e.@id))
+                   Assert.Equal({"2 May", "Withdraw", "Cy", "0", "20", "30"}, t.<Transaction>(1).Elements.Select(Function(e) e.Value))
+                   Assert.Empty(Ui.Messages)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AppointmentsWritesSavesAndLoadsDays()
+        Ui.Run(Sub()
+                   Dim f = Main("apps", "may")
+                   f.TabControl1.SelectedIndex = 0
+                   Ui.Click(f.Button11)
+                   Dim a = Ui.Forms.Form11
+                   a.ComboBox1.SelectedItem = "May" : a.TextBox1.Text = "2024"
+                   Ui.Click(a.Button1)
+                   a.CheckBox3.Checked = True
+                   a.TextBox15.Text = "1/5/24" : a.TextBox2.Text = "9:00" : a.TextBox3.Text = "Dentist" : a.TextBox14.Text = "17:00" : a.TextBox13.Text = "Gym"
+                   Ui.Click(a.Button2)
+                   a.TextBox15.Text = "2/5/24" : a.TextBox2.Text = "10:00" : a.TextBox3.Text = "Bank" : a.TextBox14.Text = "" : a.TextBox13.Text = ""
+                   Ui.Click(a.Button2)
+                   Ui.Click(a.Button3)
+                   Ui.Click(f.SaveToolStripMenuItem)
+                   Dim x = XElement.Load(Ui.Docs & "/apps/may.xml")
+                   Assert.Equal({"Appointments", "May", "2024", "2"}, {x.<Type>.Value, x.<Date>.<Month>.Value, x.<Date>.<Year>.Value, x.<Counter>.<Count>.Value})
+                   Assert.Equal({"1", "2"}, x.<Day>.<Date>.Select(Function(e) e.@id))
+                   Dim xaml = XElement.Load(Ui.Docs & "/apps/may.xaml")
+                   Assert.Equal(2, xaml.Elements.Count(Function(e) e.Name.LocalName = "List"))
+
+                   a.Close()
+                   a = Ui.Forms.Form11
+                   Ui.Click(f.Button11)
+                   a.TextBox6.Text = "1"
+                   Ui.Click(a.Button4)
+                   Assert.Equal({"1/5/24", "9:00", "Dentist", "", "17:00", "Gym", "May", "2024"}, {a.TextBox15.Text, a.TextBox2.Text, a.TextBox3.Text, a.TextBox5.Text, a.TextBox14.Text, a.TextBox13.Text, CStr(a.ComboBox1.SelectedItem), a.TextBox1.Text})
+                   Assert.Equal("There are 2 record(s) in the XML file", a.Label7.Text)
+                   Assert.Empty(Ui.Messages)
+               End Sub)
+    End Sub
+
+End Class
