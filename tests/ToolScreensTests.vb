@@ -120,4 +120,76 @@ Public Class ToolScreensTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub AppointmentsTranscribesTheDaysAfterTheIdUpToTheEnd()
+        Ui.Run(Sub()
+                   Dim f = Main("appt", "june")
+                   Directory.CreateDirectory(Ui.Docs & "/appt")
+                   Dim days = From i In {1, 2, 3} Select <Day><Date id=<%= i %>><%= i %>/6</Date><Entries><Tim1 id=<%= i %>>9:00</Tim1><App1 id=<%= i %>>Job <%= i %></App1></Entries></Day>
+                   File.WriteAllText(Ui.Docs & "/appt/june.xml", <Appointments><Type>Appointments</Type><%= days %><Counter><Count>3</Count></Counter></Appointments>.ToString)
+                   f.TextBox7.Text = Ui.Docs & "\appt\"
+                   f.TabControl1.SelectedIndex = 0
+                   Ui.Click(f.Button11)
+                   Dim a = Ui.Forms.Form11
+                   a.CheckBox3.Checked = True
+                   a.TextBox6.Text = "1" : a.TextBox8.Text = "3"
+                   Ui.Click(a.Button5)
+                   Dim x = XElement.Parse("<R>" & f.RichTextBox1.Text & "</R>")
+                   Assert.Equal({"2/6", "3/6"}, x.<Day>.<Date>.Select(Function(e) e.Value))
+                   Assert.Equal({"2", "3"}, x.<Day>.<Date>.Select(Function(e) e.@id))
+                   Assert.Equal({"Job 2", "Job 3"}, x.<Day>.<Entries>.<App1>.Select(Function(e) e.Value))
+                   Assert.Empty(Ui.Messages)
+                   a.TextBox6.Text = "x"
+                   Ui.Click(a.Button5)
+                   Assert.Equal({"Choose a proper range."}, Ui.Messages)
+               End Sub)
+    End Sub
+
+    Private Const ContactsTable As String = "<Contacts><Type>Email Contacts</Type><Contact id=""1""><Name>Ann</Name></Contact></Contacts>"
+
+    <Fact>
+    Public Sub TableMakerSavesAndOpensATableXmlFile()
+        Ui.Run(Sub()
+                   Dim f = Main("tables", "people")
+                   Ui.Click(f.TableXMLMakerReaderToolStripMenuItem)
+                   Dim t = Ui.Forms.Form13
+                   t.RichTextBox1.Text = ContactsTable
+                   Ui.Click(t.SaveToolStripMenuItem)
+                   Assert.Equal(ContactsTable, File.ReadAllText(Ui.Docs & "/tables/people.t.xml"))
+                   Ui.Click(t.Button2)
+                   Ui.Click(t.OpenToolStripMenuItem)
+                   Assert.Equal(ContactsTable, t.RichTextBox1.Text)
+                   t.RichTextBox1.Text = "<Contacts />"
+                   Ui.Click(t.SaveToolStripMenuItem)
+                   Ui.Click(t.OpenToolStripMenuItem)
+                   Assert.Equal("<Contacts />", t.RichTextBox1.Text)
+                   Assert.Empty(Ui.Messages)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TableMakerViewSetsTheTableRowForContactsAndSearchTables()
+        Ui.Run(Sub()
+                   Dim f = Main("views", "people")
+                   Directory.CreateDirectory(Ui.Docs & "/views")
+                   File.WriteAllText(Ui.Docs & "/views/people.t.xml", ContactsTable)
+                   File.WriteAllText(Ui.Docs & "/views/found.t.xml", "<search><Type>Search</Type><result id=""1""><Name>a.txt</Name></result></search>")
+                   File.WriteAllText(Ui.Docs & "/views/week.t.xml", "<Timetable><Type>School Timetable</Type></Timetable>")
+                   Ui.Click(f.TableXMLMakerReaderToolStripMenuItem)
+                   Dim t = Ui.Forms.Form13
+                   Ui.Click(t.Button1)
+                   Assert.Equal("Contact", Ui.Forms.Form14.Type)
+                   Assert.True(Ui.Forms.Form14.Visible)
+                   t.TextBox3.Text = "found"
+                   Ui.Click(t.Button1)
+                   Assert.Equal("result", Ui.Forms.Form14.Type)
+                   Assert.Empty(Ui.Messages)
+                   t.TextBox3.Text = "week"
+                   Ui.Click(t.Button1)
+                   t.TextBox3.Text = "missing"
+                   Ui.Click(t.Button1)
+                   Assert.Equal({"This file type is not yet supported by this function!!", "Loading of Document Failed!"}, Ui.Messages)
+               End Sub)
+    End Sub
+
 End Class
