@@ -192,4 +192,64 @@ Public Class ToolScreensTests
                End Sub)
     End Sub
 
+    ' A folder holding one file of each kind Search finds, and a .png it passes over.
+    Private Function SearchFolder() As String
+        Dim d = Ui.Docs & "/find"
+        If Directory.Exists(d) Then Directory.Delete(d, True)
+        Directory.CreateDirectory(d & "/sub")
+        File.WriteAllText(d & "/note.xml", "<Note>hello xml</Note>", System.Text.Encoding.Unicode)
+        File.WriteAllText(d & "/list.t.xml", ContactsTable, System.Text.Encoding.Unicode)
+        File.WriteAllText(d & "/sub/memo.txt", "hello txt")
+        File.WriteAllText(d & "/story.rtf", "{\rtf1\ansi hello rtf\par}")
+        File.WriteAllText(d & "/pic.png", "")
+        Return d
+    End Function
+
+    <Fact>
+    Public Sub SearchListsXmlTxtAndRtfFilesAsATable()
+        Ui.Run(Sub()
+                   Dim f = Main("x", "x")
+                   Dim d = SearchFolder()
+                   Ui.Click(f.SearchToolStripMenuItem)
+                   Ui.Forms.Form18.TextBox1.Text = d
+                   Ui.Click(Ui.Forms.Form18.Button1)
+                   Dim x = XElement.Load(Ui.Docs & "/XMLO/search.t.xml")
+                   Assert.Equal("Search", x.<Type>.Value)
+                   Assert.Equal({"list.t.xml", "memo.txt", "note.xml", "story.rtf"}, x.<result>.<Name>.Select(Function(e) e.Value).OrderBy(Function(n) n))
+                   Assert.Equal({"1", "2", "3", "4"}, x.<result>.Select(Function(e) e.@id))
+                   Assert.Equal(x.ToString, Ui.Forms.Form13.RichTextBox1.Text)
+                   Assert.Equal("result", Ui.Forms.Form14.Type)
+                   Assert.Empty(Ui.Messages)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SearchOpensEachKindOfFileById()
+        Ui.Run(Sub()
+                   Ui.Options(Xaml:="Unchecked")
+                   Dim f = Ui.Forms.Form1
+                   f.Show()
+                   Dim d = Path.GetFullPath(SearchFolder())
+                   Dim results = {"note.xml", "list.t.xml", "sub/memo.txt", "story.rtf"}.Select(
+                       Function(n, k) <result id=<%= k + 1 %>><Name><%= Path.GetFileName(n) %></Name><Directory><%= Path.GetDirectoryName(d & "/" & n) %></Directory><Extension><%= Path.GetExtension(n) %></Extension></result>)
+                   File.WriteAllText(Ui.Docs & "/XMLO/search.t.xml", <search><Type>Search</Type><%= results %></search>.ToString)
+                   Ui.Click(f.SearchToolStripMenuItem)
+                   Dim s = Ui.Forms.Form18
+                   s.TextBox2.Text = "1"
+                   Ui.Click(s.Button2)
+                   Assert.Equal("<Note>hello xml</Note>", f.RichTextBox1.Text)
+                   Assert.Equal("note", f.TextBox3.Text)
+                   s.TextBox2.Text = "2"
+                   Ui.Click(s.Button2)
+                   Assert.Equal(ContactsTable, Ui.Forms.Form13.RichTextBox1.Text)
+                   s.TextBox2.Text = "3"
+                   Ui.Click(s.Button2)
+                   Assert.Equal("hello txt", Ui.Forms.Form10.RichTextBox1.Text)
+                   s.TextBox2.Text = "4"
+                   Ui.Click(s.Button2)
+                   Assert.Equal("hello rtf", Ui.Forms.Form10.RichTextBox1.Text.Trim)
+                   Assert.Empty(Ui.Messages)
+               End Sub)
+    End Sub
+
 End Class
