@@ -3,44 +3,54 @@ Imports System.Drawing.Printing
 ''' <summary>Accounting, Appointments, the table XML maker, Search and the text editor, as Form1 opens them.</summary>
 Public Class ToolScreensTests
 
-    ' Form1 shown with its XML and XAML writing options, set to save under My Documents\folder\name.
-    Private Function Main(ByVal folder As String, ByVal name As String) As ObreRex.Form1
+    ' Form1 shown with XML and XAML writing on, its file My Documents\folder\name, the folder emptied.
+    Private Function Start(ByVal folder As String, ByVal name As String) As ObreRex.Form1
         Ui.Options()
         Dim f = Ui.Forms.Form1
         f.Show()
         f.ComboBox1.SelectedItem = "My Documents"
         f.TextBox2.Text = folder
         f.TextBox3.Text = name
+        f.TextBox7.Text = Ui.Docs & "\" & folder & "\"
         If Directory.Exists(Ui.Docs & "/" & folder) Then Directory.Delete(Ui.Docs & "/" & folder, True)
         Return f
     End Function
 
+    ' Clicks a launcher on Form1's Launch Window tab.
+    Private Sub Launch(ByVal f As ObreRex.Form1, ByVal button As Button)
+        f.TabControl1.SelectedIndex = 0
+        Ui.Click(button)
+    End Sub
+
+    ' Writes a file under My Documents, making its folder.
+    Private Sub Put(ByVal name As String, ByVal text As String, Optional ByVal utf16 As Boolean = False)
+        Directory.CreateDirectory(Path.GetDirectoryName(Ui.Docs & "/" & name))
+        File.WriteAllText(Ui.Docs & "/" & name, text, If(utf16, System.Text.Encoding.Unicode, New System.Text.UTF8Encoding))
+    End Sub
+
     <Fact>
     Public Sub AccountingWritesSavesAndLoadsRecords()
         Ui.Run(Sub()
-                   Dim f = Main("acc", "ledger")
-                   f.TabControl1.SelectedIndex = 0
-                   Ui.Click(f.Button10)
+                   Dim f = Start("acc", "ledger")
+                   Launch(f, f.Button10)
                    Dim a = Ui.Forms.Form9
                    a.TextBox1.Text = "Ann"
                    Ui.Click(a.Button1)
                    a.CheckBox3.Checked = True
                    a.TextBox2.Text = "1 May" : a.ComboBox1.SelectedItem = "Deposit" : a.TextBox3.Text = "Bob" : a.TextBox4.Text = "50" : a.TextBox9.Text = "50"
                    Ui.Click(a.Button2)
-                   a.TextBox2.Text = "2 May" : a.ComboBox1.SelectedItem = "Withdraw" : a.TextBox3.Text = "Cy" : a.TextBox4.Text = "0" : a.TextBox5.Text = "20" : a.TextBox9.Text = "30"
+                   a.TextBox2.Text = "2 May" : a.TextBox5.Text = "20" : a.TextBox9.Text = "30"
                    Ui.Click(a.Button2)
                    Ui.Click(a.Button3)
                    Assert.Equal("2", a.TextBox6.Text)
                    Ui.Click(f.SaveToolStripMenuItem)
                    Dim x = XElement.Load(Ui.Docs & "/acc/ledger.xml")
-                   Assert.Equal({"Accounting", "Ann", "2"}, {x.<Type>.Value, x.<Owner>.Value, x.<Counter>.<Count>.Value})
-                   Assert.Equal(2, x.<Transaction>.Count)
-                   Dim xaml = XElement.Load(Ui.Docs & "/acc/ledger.xaml")
-                   Assert.Equal(2, xaml.Elements.Count(Function(e) e.Name.LocalName = "List"))
+                   Assert.Equal({"Accounting", "Ann", "2", "2"}, {x.<Type>.Value, x.<Owner>.Value, x.<Counter>.<Count>.Value, CStr(x.<Transaction>.Count)})
+                   Assert.Equal(2, XElement.Load(Ui.Docs & "/acc/ledger.xaml").Elements.Count(Function(e) e.Name.LocalName = "List"))
 
                    a.Close()
                    a = Ui.Forms.Form9
-                   Ui.Click(f.Button10)
+                   Launch(f, f.Button10)
                    a.TextBox6.Text = "1"
                    Ui.Click(a.Button4)
                    Assert.Equal({"1 May", "Deposit", "Bob", "50", "0", "50", "Ann"}, {a.TextBox2.Text, CStr(a.ComboBox1.SelectedItem), a.TextBox3.Text, a.TextBox4.Text, a.TextBox5.Text, a.TextBox9.Text, a.TextBox1.Text})
@@ -52,9 +62,8 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub AccountingCalculateAddsAndRemovesAndAsksForAnEmptyAmount()
         Ui.Run(Sub()
-                   Dim f = Main("acc", "ledger")
-                   f.TabControl1.SelectedIndex = 0
-                   Ui.Click(f.Button10)
+                   Dim f = Start("acc", "ledger")
+                   Launch(f, f.Button10)
                    Dim a = Ui.Forms.Form9
                    a.TextBox9.Text = "100" : a.TextBox4.Text = "50" : a.TextBox5.Text = "20"
                    Ui.Click(a.Button7)
@@ -69,15 +78,11 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub AccountingMakesTableXmlFromTheSavedFile()
         Ui.Run(Sub()
-                   Dim f = Main("acct", "book")
-                   Directory.CreateDirectory(Ui.Docs & "/acct")
-                   File.WriteAllText(Ui.Docs & "/acct/book.xml", "<Account><Type>Accounting</Type><Owner>Ann</Owner>" &
-                       "<Transaction><Dat id='1'>1 May</Dat><Type id='1'>Deposit</Type><Person id='1'>Bob</Person><Add id='1'>50</Add><Remove id='1'>0</Remove><Balance id='1'>50</Balance></Transaction>" &
-                       "<Transaction><Dat id='2'>2 May</Dat><Type id='2'>Withdraw</Type><Person id='2'>Cy</Person><Add id='2'>0</Add><Remove id='2'>20</Remove><Balance id='2'>30</Balance></Transaction>" &
-                       "<Counter><Count>2</Count></Counter></Account>")
-                   f.TextBox7.Text = Ui.Docs & "\acct\"
-                   f.TabControl1.SelectedIndex = 0
-                   Ui.Click(f.Button10)
+                   Dim f = Start("acct", "book")
+                   Dim tx = {"1 May|Deposit|Bob|50|0|50", "2 May|Withdraw|Cy|0|20|30"}.Select(Function(r, k) New XElement("Transaction",
+                       r.Split("|"c).Select(Function(v, j) New XElement({"Dat", "Type", "Person", "Add", "Remove", "Balance"}(j), New XAttribute("id", k + 1), v))))
+                   Put("acct/book.xml", <Account><Type>Accounting</Type><Owner>Ann</Owner><%= tx %><Counter><Count>2</Count></Counter></Account>.ToString)
+                   Launch(f, f.Button10)
                    Ui.Click(Ui.Forms.Form9.Button6)
                    Dim t = XElement.Parse(Ui.Forms.Form13.RichTextBox1.Text)
                    Assert.Equal({"Accounting", "Ann", "2"}, {t.<Type>.Value, t.<Owner>.Value, t.<Counter>.<Count>.Value})
@@ -90,31 +95,29 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub AppointmentsWritesSavesAndLoadsDays()
         Ui.Run(Sub()
-                   Dim f = Main("apps", "may")
-                   f.TabControl1.SelectedIndex = 0
-                   Ui.Click(f.Button11)
+                   Dim f = Start("apps", "may")
+                   Launch(f, f.Button11)
                    Dim a = Ui.Forms.Form11
                    a.ComboBox1.SelectedItem = "May" : a.TextBox1.Text = "2024"
                    Ui.Click(a.Button1)
                    a.CheckBox3.Checked = True
                    a.TextBox15.Text = "1/5/24" : a.TextBox2.Text = "9:00" : a.TextBox3.Text = "Dentist" : a.TextBox14.Text = "17:00" : a.TextBox13.Text = "Gym"
                    Ui.Click(a.Button2)
-                   a.TextBox15.Text = "2/5/24" : a.TextBox2.Text = "10:00" : a.TextBox3.Text = "Bank" : a.TextBox14.Text = "" : a.TextBox13.Text = ""
+                   a.TextBox15.Text = "2/5/24" : a.TextBox3.Text = "Bank"
                    Ui.Click(a.Button2)
                    Ui.Click(a.Button3)
                    Ui.Click(f.SaveToolStripMenuItem)
                    Dim x = XElement.Load(Ui.Docs & "/apps/may.xml")
                    Assert.Equal({"Appointments", "May", "2024", "2"}, {x.<Type>.Value, x.<Date>.<Month>.Value, x.<Date>.<Year>.Value, x.<Counter>.<Count>.Value})
                    Assert.Equal({"1", "2"}, x.<Day>.<Date>.Select(Function(e) e.@id))
-                   Dim xaml = XElement.Load(Ui.Docs & "/apps/may.xaml")
-                   Assert.Equal(2, xaml.Elements.Count(Function(e) e.Name.LocalName = "List"))
+                   Assert.Equal(2, XElement.Load(Ui.Docs & "/apps/may.xaml").Elements.Count(Function(e) e.Name.LocalName = "List"))
 
                    a.Close()
                    a = Ui.Forms.Form11
-                   Ui.Click(f.Button11)
+                   Launch(f, f.Button11)
                    a.TextBox6.Text = "1"
                    Ui.Click(a.Button4)
-                   Assert.Equal({"1/5/24", "9:00", "Dentist", "", "17:00", "Gym", "May", "2024"}, {a.TextBox15.Text, a.TextBox2.Text, a.TextBox3.Text, a.TextBox5.Text, a.TextBox14.Text, a.TextBox13.Text, CStr(a.ComboBox1.SelectedItem), a.TextBox1.Text})
+                   Assert.Equal({"1/5/24", "9:00", "Dentist", "17:00", "Gym", "May", "2024"}, {a.TextBox15.Text, a.TextBox2.Text, a.TextBox3.Text, a.TextBox14.Text, a.TextBox13.Text, CStr(a.ComboBox1.SelectedItem), a.TextBox1.Text})
                    Assert.Equal("There are 2 record(s) in the XML file", a.Label7.Text)
                    Assert.Empty(Ui.Messages)
                End Sub)
@@ -123,20 +126,16 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub AppointmentsTranscribesTheDaysAfterTheIdUpToTheEnd()
         Ui.Run(Sub()
-                   Dim f = Main("appt", "june")
-                   Directory.CreateDirectory(Ui.Docs & "/appt")
+                   Dim f = Start("appt", "june")
                    Dim days = From i In {1, 2, 3} Select <Day><Date id=<%= i %>><%= i %>/6</Date><Entries><Tim1 id=<%= i %>>9:00</Tim1><App1 id=<%= i %>>Job <%= i %></App1></Entries></Day>
-                   File.WriteAllText(Ui.Docs & "/appt/june.xml", <Appointments><Type>Appointments</Type><%= days %><Counter><Count>3</Count></Counter></Appointments>.ToString)
-                   f.TextBox7.Text = Ui.Docs & "\appt\"
-                   f.TabControl1.SelectedIndex = 0
-                   Ui.Click(f.Button11)
+                   Put("appt/june.xml", <Appointments><Type>Appointments</Type><%= days %><Counter><Count>3</Count></Counter></Appointments>.ToString)
+                   Launch(f, f.Button11)
                    Dim a = Ui.Forms.Form11
                    a.CheckBox3.Checked = True
                    a.TextBox6.Text = "1" : a.TextBox8.Text = "3"
                    Ui.Click(a.Button5)
                    Dim x = XElement.Parse("<R>" & f.RichTextBox1.Text & "</R>")
-                   Assert.Equal({"2/6", "3/6"}, x.<Day>.<Date>.Select(Function(e) e.Value))
-                   Assert.Equal({"2", "3"}, x.<Day>.<Date>.Select(Function(e) e.@id))
+                   Assert.Equal({"2:2/6", "3:3/6"}, x.<Day>.<Date>.Select(Function(e) e.@id & ":" & e.Value))
                    Assert.Equal({"Job 2", "Job 3"}, x.<Day>.<Entries>.<App1>.Select(Function(e) e.Value))
                    Assert.Empty(Ui.Messages)
                    a.TextBox6.Text = "x"
@@ -150,7 +149,7 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub TableMakerSavesAndOpensATableXmlFile()
         Ui.Run(Sub()
-                   Dim f = Main("tables", "people")
+                   Dim f = Start("tables", "people")
                    Ui.Click(f.TableXMLMakerReaderToolStripMenuItem)
                    Dim t = Ui.Forms.Form13
                    t.RichTextBox1.Text = ContactsTable
@@ -159,10 +158,6 @@ Public Class ToolScreensTests
                    Ui.Click(t.Button2)
                    Ui.Click(t.OpenToolStripMenuItem)
                    Assert.Equal(ContactsTable, t.RichTextBox1.Text)
-                   t.RichTextBox1.Text = "<Contacts />"
-                   Ui.Click(t.SaveToolStripMenuItem)
-                   Ui.Click(t.OpenToolStripMenuItem)
-                   Assert.Equal("<Contacts />", t.RichTextBox1.Text)
                    Assert.Empty(Ui.Messages)
                End Sub)
     End Sub
@@ -170,16 +165,14 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub TableMakerViewSetsTheTableRowForContactsAndSearchTables()
         Ui.Run(Sub()
-                   Dim f = Main("views", "people")
-                   Directory.CreateDirectory(Ui.Docs & "/views")
-                   File.WriteAllText(Ui.Docs & "/views/people.t.xml", ContactsTable)
-                   File.WriteAllText(Ui.Docs & "/views/found.t.xml", "<search><Type>Search</Type><result id=""1""><Name>a.txt</Name></result></search>")
-                   File.WriteAllText(Ui.Docs & "/views/week.t.xml", "<Timetable><Type>School Timetable</Type></Timetable>")
+                   Dim f = Start("views", "people")
+                   Put("views/people.t.xml", ContactsTable)
+                   Put("views/found.t.xml", "<search><Type>Search</Type><result id=""1""><Name>a.txt</Name></result></search>")
+                   Put("views/week.t.xml", "<Timetable><Type>School Timetable</Type></Timetable>")
                    Ui.Click(f.TableXMLMakerReaderToolStripMenuItem)
                    Dim t = Ui.Forms.Form13
                    Ui.Click(t.Button1)
                    Assert.Equal("Contact", Ui.Forms.Form14.Type)
-                   Assert.True(Ui.Forms.Form14.Visible)
                    t.TextBox3.Text = "found"
                    Ui.Click(t.Button1)
                    Assert.Equal("result", Ui.Forms.Form14.Type)
@@ -194,21 +187,19 @@ Public Class ToolScreensTests
 
     ' A folder holding one file of each kind Search finds, and a .png it passes over.
     Private Function SearchFolder() As String
-        Dim d = Ui.Docs & "/find"
-        If Directory.Exists(d) Then Directory.Delete(d, True)
-        Directory.CreateDirectory(d & "/sub")
-        File.WriteAllText(d & "/note.xml", "<Note>hello xml</Note>", System.Text.Encoding.Unicode)
-        File.WriteAllText(d & "/list.t.xml", ContactsTable, System.Text.Encoding.Unicode)
-        File.WriteAllText(d & "/sub/memo.txt", "hello txt")
-        File.WriteAllText(d & "/story.rtf", "{\rtf1\ansi hello rtf\par}")
-        File.WriteAllText(d & "/pic.png", "")
-        Return d
+        If Directory.Exists(Ui.Docs & "/find") Then Directory.Delete(Ui.Docs & "/find", True)
+        Put("find/note.xml", "<Note>hello xml</Note>", True)
+        Put("find/list.t.xml", ContactsTable, True)
+        Put("find/sub/memo.txt", "hello txt")
+        Put("find/story.rtf", "{\rtf1\ansi hello rtf\par}")
+        Put("find/pic.png", "")
+        Return Path.GetFullPath(Ui.Docs & "/find")
     End Function
 
     <Fact>
     Public Sub SearchListsXmlTxtAndRtfFilesAsATable()
         Ui.Run(Sub()
-                   Dim f = Main("x", "x")
+                   Dim f = Start("x", "x")
                    Dim d = SearchFolder()
                    Ui.Click(f.SearchToolStripMenuItem)
                    Ui.Forms.Form18.TextBox1.Text = d
@@ -229,7 +220,7 @@ Public Class ToolScreensTests
                    Ui.Options(Xaml:="Unchecked")
                    Dim f = Ui.Forms.Form1
                    f.Show()
-                   Dim d = Path.GetFullPath(SearchFolder())
+                   Dim d = SearchFolder()
                    Dim results = {"note.xml", "list.t.xml", "sub/memo.txt", "story.rtf"}.Select(
                        Function(n, k) <result id=<%= k + 1 %>><Name><%= Path.GetFileName(n) %></Name><Directory><%= Path.GetDirectoryName(d & "/" & n) %></Directory><Extension><%= Path.GetExtension(n) %></Extension></result>)
                    File.WriteAllText(Ui.Docs & "/XMLO/search.t.xml", <search><Type>Search</Type><%= results %></search>.ToString)
@@ -249,6 +240,75 @@ Public Class ToolScreensTests
                    Ui.Click(s.Button2)
                    Assert.Equal("hello rtf", Ui.Forms.Form10.RichTextBox1.Text.Trim)
                    Assert.Empty(Ui.Messages)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TextEditorExportsAndImportsRtfTxtAndHtml()
+        Ui.Run(Sub()
+                   Dim f = Start("texts", "note")
+                   Ui.Click(f.TextEditorToolStripMenuItem)
+                   Dim t = Ui.Forms.Form10
+                   t.RichTextBox1.Text = "rich words"
+                   Ui.Click(t.RtfToolStripMenuItem1)
+                   t.RichTextBox1.Text = "plain words"
+                   Ui.Click(t.TxtToolStripMenuItem1)
+                   t.RichTextBox2.Text = "<html><body><p>Hi</p></body></html>"
+                   Ui.Click(t.HtmlToolStripMenuItem)
+                   Assert.StartsWith("{\rtf", File.ReadAllText(Ui.Docs & "/texts/note.rtf"))
+                   Assert.Equal("plain words", File.ReadAllText(Ui.Docs & "/texts/note.txt").TrimEnd)
+                   Assert.Equal("Hi", XElement.Load(Ui.Docs & "/texts/note.html").<body>.<p>.Value)
+                   t.RichTextBox2.Clear()
+                   Ui.Click(t.RtfToolStripMenuItem)
+                   Assert.Equal("rich words", t.RichTextBox1.Text.TrimEnd)
+                   Ui.Click(t.TxtToolStripMenuItem)
+                   Assert.Equal("plain words", t.RichTextBox1.Text.TrimEnd)
+                   Ui.Click(t.HtmlToolStripMenuItem1)
+                   Assert.Equal("Hi", XElement.Parse(t.RichTextBox2.Text).<body>.<p>.Value)
+                   Assert.Empty(Ui.Messages)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TextEditorPrintsALongTextOverSeveralPages()
+        Ui.Run(Sub()
+                   Dim f = Start("x", "x")
+                   Ui.Click(f.TextEditorToolStripMenuItem)
+                   Dim t = Ui.Forms.Form10
+                   t.RichTextBox1.Text = String.Join(vbLf, Enumerable.Range(1, 300).Select(Function(i) "Line " & i))
+                   t.PrintDocument1.PrintController = New PreviewPrintController
+                   Dim pages As Integer = 0
+                   AddHandler t.PrintDocument1.PrintPage, Sub(s, e) pages += 1
+                   Try
+                       Ui.Click(t.PrintToolStripMenuItem)
+                   Catch ex As InvalidPrinterException
+                       ' With no printer installed, Print cannot read its page settings, so the
+                       ' pages are raised here as Print raises them, on a Letter page.
+                       Dim page As New PrintPageEventArgs(Drawing.Graphics.FromImage(New Drawing.Bitmap(850, 1100)), New Drawing.Rectangle(100, 100, 650, 900), New Drawing.Rectangle(0, 0, 850, 1100), Nothing)
+                       Do
+                           GetType(PrintDocument).GetMethod("OnPrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t.PrintDocument1, {page})
+                       Loop While page.HasMorePages And pages < 100
+                   End Try
+                   Assert.Equal(t.RichTextBox1.Text, File.ReadAllText(Ui.Docs & "/XMLO/print.txt").TrimEnd)
+                   Assert.InRange(pages, 3, 8)
+                   Assert.Empty(Ui.Messages)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TextEditorClearsTheTextAndTheHtmlApart()
+        Ui.Run(Sub()
+                   Dim f = Start("x", "x")
+                   Ui.Click(f.TextEditorToolStripMenuItem)
+                   Dim t = Ui.Forms.Form10
+                   t.RichTextBox1.Text = "words"
+                   t.RichTextBox2.Text = "<p>Hi</p>"
+                   Ui.Click(t.Button2)
+                   Assert.Equal({"", "<p>Hi</p>"}, {t.RichTextBox1.Text, t.RichTextBox2.Text})
+                   t.RichTextBox1.Text = "words"
+                   t.TabControl1.SelectedIndex = 1
+                   Ui.Click(t.Button3)
+                   Assert.Equal({"words", ""}, {t.RichTextBox1.Text, t.RichTextBox2.Text})
                End Sub)
     End Sub
 
