@@ -132,19 +132,19 @@ Public Class ScreenTests
     <Fact>
     Public Sub TableViewShowsTheFileEachViewTableNames()
         Ui.Run(Sub()
-                   Directory.CreateDirectory(Ui.Docs & "/Tables")
-                   File.WriteAllText(Ui.Docs & "/Tables/pw.t.xml",
+                   Directory.CreateDirectory(Ui.Docs & "/TableView")
+                   File.WriteAllText(Ui.Docs & "/TableView/pw.t.xml",
                        <Passwords><Type>Passwords</Type>
                            <Service id="1"><Site>mail</Site><Username>ann</Username><Password>p1</Password></Service>
                            <Service id="2"><Site>bank</Site><Username>bob</Username><Password>p2</Password></Service>
                            <Counter><Count>2</Count></Counter></Passwords>.ToString)
-                   File.WriteAllText(Ui.Docs & "/Tables/found.t.xml",
+                   File.WriteAllText(Ui.Docs & "/TableView/found.t.xml",
                        <search><Type>Search</Type><result id="7"><FullName>/a/b.txt</FullName><Name>b.txt</Name></result></search>.ToString)
                    Ui.Options()
                    Dim f13 = Ui.Forms.Form13
                    f13.Show()
                    f13.ComboBox1.SelectedItem = "My Documents"
-                   f13.TextBox2.Text = "Tables"
+                   f13.TextBox2.Text = "TableView"
                    f13.TextBox3.Text = "pw"
                    Ui.Click(f13.Button1)
                    Dim g = Ui.Forms.Form14.DataGridView1
