@@ -244,7 +244,7 @@ Public Class ToolScreensTests
     End Sub
 
     <Fact>
-    Public Sub TextEditorExportsAndImportsRtfTxtAndHtml()
+    Public Sub TextEditorExportsAndImportsRtfTxtAndHtmlAndOpensTheBrowser()
         Ui.Run(Sub()
                    Dim f = Start("texts", "note")
                    Ui.Click(f.TextEditorToolStripMenuItem)
@@ -265,6 +265,9 @@ Public Class ToolScreensTests
                    Assert.Equal("plain words", t.RichTextBox1.Text.TrimEnd)
                    Ui.Click(t.HtmlToolStripMenuItem1)
                    Assert.Equal("Hi", XElement.Parse(t.RichTextBox2.Text).<body>.<p>.Value)
+                   Ui.Click(t.SaveHtmlAndOpenInBrowserToolStripMenuItem)
+                   Assert.True(Ui.Forms.Form15.Visible)
+                   Assert.Equal(t.TextBox7.Text & "note.html", Ui.Forms.Form15.ToolStripTextBox1.Text)
                    Assert.Empty(Ui.Messages)
                End Sub)
     End Sub
