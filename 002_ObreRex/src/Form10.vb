@@ -510,71 +510,16 @@ b
     End Sub
 
     Public Sub DocLoadPasswords()
-        Try
-            Dim doc As XElement = XElement.Load(Form1.TextBox7.Text & Form1.TextBox3.Text & ".xml")
-            Dim counter = <Root><%= From el In doc.Elements("Counter").Elements("Count") Select el %></Root>
-            Dim xmlFinCount As Integer = counter
-
-            RichTextBox1.Clear()
-
-            Dim service = doc.Elements("Service")
-            For i As Integer = 1 To xmlFinCount
-                RichTextBox1.Text = RichTextBox1.Text & "ID: " & i & vbCr & _
-                    "Service\Site: " & DocField(service, "Site", i) & vbCr & _
-                    "Username: " & DocField(service, "Username", i) & vbCr & _
-                    "Password: " & DocField(service, "Password", i) & vbCr & vbCr
-            Next
-        Catch ex As Exception
-            MsgBox("No file has been loaded.")
-        End Try
+        DocLoadRecords("Service", {"Site", "Username", "Password"}, {"Service\Site", "Username", "Password"})
     End Sub
 
     Public Sub DocLoadPetrol()
-        Try
-            Dim doc As XElement = XElement.Load(Form1.TextBox7.Text & Form1.TextBox3.Text & ".xml")
-            Dim counter = <Root><%= From el In doc.Elements("Counter").Elements("Count") Select el %></Root>
-            Dim xmlFinCount As Integer = counter
-
-            RichTextBox1.Clear()
-
-            Dim report = doc.Elements("Report")
-            For i As Integer = 1 To xmlFinCount
-                RichTextBox1.Text = RichTextBox1.Text & "ID: " & i & vbCr & _
-                    "Dat: " & DocField(report, "Dat", i) & vbCr & _
-                    "Kilometres: " & DocField(report, "Kilometres", i) & vbCr & _
-                    "Litres: " & DocField(report, "Litres", i) & vbCr & _
-                    "Cost: " & DocField(report, "Cost", i) & vbCr & vbCr
-            Next
-        Catch ex As Exception
-            MsgBox("No file has been loaded.")
-        End Try
+        DocLoadRecords("Report", {"Dat", "Kilometres", "Litres", "Cost"})
     End Sub
 
     Public Sub DocLoadAccounting()
-        Try
-            Dim doc As XElement = XElement.Load(Form1.TextBox7.Text & Form1.TextBox3.Text & ".xml")
-            Dim counter = <Root><%= From el In doc.Elements("Counter").Elements("Count") Select el %></Root>
-            Dim xmlFinCount As Integer = counter
-
-            RichTextBox1.Clear()
-
-            Dim xmlOwner = <Root><%= From el In doc.Elements("Owner") Select el %></Root>
-            Dim owner As String = xmlOwner
-            RichTextBox1.Text = RichTextBox1.Text & "Owner: " & owner & vbCr & vbCr
-
-            Dim transaction = doc.Elements("Transaction")
-            For i As Integer = 1 To xmlFinCount
-                RichTextBox1.Text = RichTextBox1.Text & "ID: " & i & vbCr & _
-                    "Date of Transaction: " & DocField(transaction, "Dat", i) & vbCr & _
-                    "Type of Transaction: " & DocField(transaction, "Type", i) & vbCr & _
-                    "By whom: " & DocField(transaction, "Person", i) & vbCr & _
-                    "Money Added: " & DocField(transaction, "Add", i) & vbCr & _
-                    "Money Removed: " & DocField(transaction, "Remove", i) & vbCr & _
-                    "Balance: " & DocField(transaction, "Balance", i) & vbCr & vbCr
-            Next
-        Catch ex As Exception
-            MsgBox("No file has been loaded.")
-        End Try
+        DocLoadRecords("Transaction", {"Dat", "Type", "Person", "Add", "Remove", "Balance"},
+                       {"Date of Transaction", "Type of Transaction", "By whom", "Money Added", "Money Removed", "Balance"}, "Owner")
     End Sub
 
     Public Sub DocLoadApps()
@@ -608,6 +553,16 @@ b
     End Sub
 
     Public Sub DocLoadStock()
+        DocLoadRecords("Transaction", {"Dat", "Item", "Add", "Remove", "Balance"})
+    End Sub
+
+    ''' <summary>
+    ''' The report of a file whose records are flat: the header element's text if one is named,
+    ''' then records 1 to the Counter, "ID: i" and one "Label: value" line a field, each record
+    ''' followed by a blank line. Labels default to the field names.
+    ''' </summary>
+    Private Sub DocLoadRecords(ByVal record As String, ByVal fields() As String, Optional ByVal labels() As String = Nothing, Optional ByVal header As String = Nothing)
+        If labels Is Nothing Then labels = fields
         Try
             Dim doc As XElement = XElement.Load(Form1.TextBox7.Text & Form1.TextBox3.Text & ".xml")
             Dim counter = <Root><%= From el In doc.Elements("Counter").Elements("Count") Select el %></Root>
@@ -615,14 +570,19 @@ b
 
             RichTextBox1.Clear()
 
-            Dim transaction = doc.Elements("Transaction")
+            If header IsNot Nothing Then
+                Dim xmlHeader = <Root><%= From el In doc.Elements(header) Select el %></Root>
+                Dim headerText As String = xmlHeader
+                RichTextBox1.Text = RichTextBox1.Text & header & ": " & headerText & vbCr & vbCr
+            End If
+
+            Dim records = doc.Elements(record)
             For i As Integer = 1 To xmlFinCount
-                RichTextBox1.Text = RichTextBox1.Text & "ID: " & i & vbCr & _
-                    "Dat: " & DocField(transaction, "Dat", i) & vbCr & _
-                    "Item: " & DocField(transaction, "Item", i) & vbCr & _
-                    "Add: " & DocField(transaction, "Add", i) & vbCr & _
-                    "Remove: " & DocField(transaction, "Remove", i) & vbCr & _
-                    "Balance: " & DocField(transaction, "Balance", i) & vbCr & vbCr
+                Dim text As String = "ID: " & i & vbCr
+                For f As Integer = 0 To fields.Length - 1
+                    text = text & labels(f) & ": " & DocField(records, fields(f), i) & vbCr
+                Next
+                RichTextBox1.Text = RichTextBox1.Text & text & vbCr
             Next
         Catch ex As Exception
             MsgBox("No file has been loaded.")
