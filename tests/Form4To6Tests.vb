@@ -27,8 +27,7 @@ Public Class Form4To6Tests
         Ui.Options()
         Dim f1 = Ui.Forms.Form1
         f1.Show()
-        f1.TabControl1.SelectTab(f1.TabPage1)
-        launcher(f1).PerformClick()
+        Ui.Launch(launcher(f1))
         Dim f As Form = form()
         ' The form's controls by name, late bound, so one routine serves the three forms.
         Dim C = Function(name As String) As Object

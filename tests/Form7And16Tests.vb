@@ -15,8 +15,7 @@ Public Class Form7And16Tests
         Ui.Run(Sub()
                    Ui.Options()
                    Ui.Forms.Form1.Show()
-                   Ui.Forms.Form1.TabControl1.SelectTab(0)
-                   Ui.Click(Ui.Forms.Form1.Button6)
+                   Ui.Launch(Ui.Forms.Form1.Button6)
                    Dim f = Ui.Forms.Form7
                    Assert.True(f.Visible And f.CheckBox1.Checked And f.CheckBox2.Checked)
                    f.CheckBox3.Checked = True
@@ -75,8 +74,7 @@ Public Class Form7And16Tests
                        "<Transaction><Dat id=""1"">1 May</Dat><Item id=""1"">Nails</Item><Add id=""1"">5</Add><Remove id=""1"">1</Remove><Balance id=""1"">4</Balance></Transaction>" &
                        "<Counter><Count>1</Count></Counter></Stock>"
                    SaveFile("stocktable")
-                   Ui.Forms.Form1.TabControl1.SelectTab(0)
-                   Ui.Click(Ui.Forms.Form1.Button6)
+                   Ui.Launch(Ui.Forms.Form1.Button6)
                    Ui.Click(Ui.Forms.Form7.Button6)
                    Dim table = XElement.Parse(Ui.Forms.Form13.RichTextBox1.Text)
                    Assert.Equal("Stock Taking", table.Element("Type").Value)
@@ -94,8 +92,7 @@ Public Class Form7And16Tests
         Ui.Run(Sub()
                    Ui.Options()
                    Ui.Forms.Form1.Show()
-                   Ui.Forms.Form1.TabControl1.SelectTab(0)
-                   Ui.Click(Ui.Forms.Form1.Button12)
+                   Ui.Launch(Ui.Forms.Form1.Button12)
                    Dim f = Ui.Forms.Form16
                    Assert.True(f.Visible And f.CheckBox1.Checked And f.CheckBox2.Checked)
                    f.CheckBox3.Checked = True

@@ -1,12 +1,5 @@
 Public Class LibraryTests
 
-    Private Shared Function Scratch(ByVal name As String) As String
-        Dim dir As String = Path.Combine(Path.GetTempPath, "linqxml-" & name)
-        If Directory.Exists(dir) Then Directory.Delete(dir, True)
-        Directory.CreateDirectory(dir)
-        Return dir
-    End Function
-
     ''' <summary>A two-record file made by WriteSkeleton, AddRecord twice and SaveRecord on record 1.</summary>
     Private Shared Function TwoRecordFile(ByVal dir As String) As String
         Dim file As String = Path.Combine(dir, "book.xml")
@@ -32,7 +25,7 @@ Public Class LibraryTests
                    c.WriteDataXml(1, "", "Ann", "Lee", "a@x", "", "", "Ms", "1", "", box)
                    c.WriteDataXml(2, "1", "Bob", "Ray", "b@x", "", "", "Mr", "2", "3", box)
                    c.EndFileXml(box, "2")
-                   Dim file As String = Path.Combine(Scratch("box"), "c.xml")
+                   Dim file As String = Path.Combine(Ui.Scratch("box"), "c.xml")
                    IO.File.WriteAllText(file, box.Text)
                    Dim t = Enumerable.Range(0, 9).Select(Function(i) New TextBox).ToArray
                    Dim count As New Label
@@ -55,7 +48,7 @@ Public Class LibraryTests
     <Fact>
     Public Sub AddAndSaveRecordsThenTranscribe()
         Ui.Run(Sub()
-                   Dim file As String = TwoRecordFile(Scratch("records"))
+                   Dim file As String = TwoRecordFile(Ui.Scratch("records"))
                    Dim c As New LinqXmlData.Contacts
                    c.LoadData("1", file)
                    Assert.Equal({"Ann", "ann@x.org", "2"}, {c.Name, c.Email1, CStr(c.Count)})
@@ -74,7 +67,7 @@ Public Class LibraryTests
     <Fact>
     Public Sub ExportsTableHtmlTextAndRtf()
         Ui.Run(Sub()
-                   Dim dir As String = Scratch("exports")
+                   Dim dir As String = Ui.Scratch("exports")
                    Dim file As String = TwoRecordFile(dir)
                    Dim c As New LinqXmlData.Contacts
                    c.MakeAndSaveTableXml(file, Path.Combine(dir, "t.xml"))
@@ -104,7 +97,7 @@ Public Class LibraryTests
     <Fact>
     Public Sub EmailContactsFinishAndLoad()
         Dim before As String = Environment.CurrentDirectory
-        Dim dir As String = Scratch("email")
+        Dim dir As String = Ui.Scratch("email")
         Directory.CreateDirectory(Path.Combine(dir, "C:"))
         Try
             Environment.CurrentDirectory = dir

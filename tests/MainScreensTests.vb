@@ -1,22 +1,10 @@
 ''' <summary>Form1's editors, options and Data Editor, and the Email Contacts (Form2) and Passwords (Form3) screens.</summary>
 Public Class MainScreensTests
 
-    ''' <summary>Shows Form1 with the editors set to My Documents\folder\name, the folder removed first.</summary>
-    Private Function Main(ByVal folder As String, ByVal name As String, Optional ByVal Formatting As String = "Unchecked") As ObreRex.Form1
-        Ui.Options(Formatting:=Formatting)
-        If Directory.Exists(Ui.Docs & "/" & folder) Then Directory.Delete(Ui.Docs & "/" & folder, True)
-        Dim f = Ui.Forms.Form1
-        f.Show()
-        f.ComboBox1.SelectedItem = "My Documents"
-        f.TextBox2.Text = folder
-        f.TextBox3.Text = name
-        Return f
-    End Function
-
     <Fact>
     Public Sub SaveNewOpenBothEditorsToMyDocumentsAndDrive()
         Ui.Run(Sub()
-                   Dim f = Main("MainSO", "notes", "Checked")
+                   Dim f = Ui.Start("MainSO", "notes", "Checked")
                    f.RichTextBox1.Text = "<a><b>x</b></a>"
                    f.RichTextBox2.Text = "<FlowDocument/>"
                    Ui.Click(f.SaveToolStripMenuItem)
@@ -60,7 +48,7 @@ Public Class MainScreensTests
     <Fact>
     Public Sub OptionsSaveLoadAndApply()
         Ui.Run(Sub()
-                   Dim f = Main("MainOpt", "x")
+                   Dim f = Ui.Start("MainOpt", "x")
                    f.TabControl1.SelectedIndex = 3
                    f.CheckBox3.Checked = False
                    f.CheckBox5.Checked = False
@@ -91,7 +79,7 @@ Public Class MainScreensTests
     <Fact>
     Public Sub DataEditorOpensTheFormOfTheFileType()
         Ui.Run(Sub()
-                   Dim f = Main("MainDE", "c")
+                   Dim f = Ui.Start("MainDE", "c")
                    f.RichTextBox1.Text = "<Contacts><Type>Email Contacts</Type></Contacts>"
                    Ui.Click(f.SaveToolStripMenuItem)
                    Ui.Click(f.DataEditorToolStripMenuItem)
@@ -115,9 +103,8 @@ Public Class MainScreensTests
 
     ''' <summary>Through Form1's launcher: Start File, Insert Data n times with Auto ID, End File, then File > Save.</summary>
     Private Function Contacts(ByVal folder As String, ByVal n As Integer) As ObreRex.Form2
-        Dim f = Main(folder, "people")
-        f.TabControl1.SelectedIndex = 0
-        Ui.Click(f.Button1)
+        Dim f = Ui.Start(folder, "people")
+        Ui.Launch(f.Button1)
         Dim c = Ui.Forms.Form2
         Ui.Click(c.Button1)
         c.CheckBox3.Checked = True
@@ -237,9 +224,8 @@ Public Class MainScreensTests
 
     ''' <summary>As Contacts, for the Passwords screen.</summary>
     Private Function Passwords(ByVal folder As String, ByVal n As Integer) As ObreRex.Form3
-        Dim f = Main(folder, "keys")
-        f.TabControl1.SelectedIndex = 0
-        Ui.Click(f.Button2)
+        Dim f = Ui.Start(folder, "keys")
+        Ui.Launch(f.Button2)
         Dim p = Ui.Forms.Form3
         Ui.Click(p.Button1)
         p.CheckBox3.Checked = True

@@ -1,12 +1,5 @@
 Public Class MyDllTests
 
-    Private Shared Function Scratch(ByVal name As String) As String
-        Dim dir As String = Path.Combine(Path.GetTempPath, "mydll-" & name)
-        If Directory.Exists(dir) Then Directory.Delete(dir, True)
-        Directory.CreateDirectory(dir)
-        Return dir
-    End Function
-
     <Fact>
     Public Sub RecordNavMovesTheIdBox()
         Ui.Run(Sub()
@@ -21,7 +14,7 @@ Public Class MyDllTests
                    Assert.Equal("3", box.Text)
                    nav.PrevRec(box)
                    Assert.Equal("2", box.Text)
-                   Dim file As String = Path.Combine(Scratch("nav"), "c.xml")
+                   Dim file As String = Path.Combine(Ui.Scratch("nav"), "c.xml")
                    IO.File.WriteAllText(file, "<Contacts><Contact/><Counter><Count>5</Count></Counter></Contacts>")
                    nav.GoToLast(box, file)
                    Assert.Equal("5", box.Text)
@@ -31,7 +24,7 @@ Public Class MyDllTests
     <Fact>
     Public Sub FormatDocIndentsXmlAndKeepsTheBoxOnBadFiles()
         Ui.Run(Sub()
-                   Dim dir As String = Scratch("format")
+                   Dim dir As String = Ui.Scratch("format")
                    Dim box As New RichTextBox
                    Dim doc As New MyDLL.Document
                    IO.File.WriteAllText(Path.Combine(dir, "good.xml"), "<a><b>x</b></a>")
@@ -80,12 +73,12 @@ Public Class MyDllTests
     <Fact>
     Public Sub SearchListsMatchingFilesInTheResultsFile()
         Ui.Run(Sub()
-                   Dim root As String = Scratch("search")
+                   Dim root As String = Ui.Scratch("search")
                    Directory.CreateDirectory(Path.Combine(root, "sub"))
                    For Each f In {"a.xml", "sub/b.txt", "sub/c.rtf", "d.dat"}
                        IO.File.WriteAllText(Path.Combine(root, f), "x")
                    Next
-                   Dim results As String = Path.Combine(Scratch("search-out"), "r.xml")
+                   Dim results As String = Path.Combine(Ui.Scratch("search-out"), "r.xml")
                    Dim s As New MyDLL.Search
                    s.SearchWithExt(root, results, ".xml", ".txt", ".rtf")
                    Dim found = XElement.Load(results).Elements("result")
@@ -100,7 +93,7 @@ Public Class MyDllTests
 
     <Fact>
     Public Sub UtilsWritesAppendsAndReads()
-        Dim file As String = Path.Combine(Scratch("utils"), "u.txt")
+        Dim file As String = Path.Combine(Ui.Scratch("utils"), "u.txt")
         Dim u As New MyDLL.Utils
         u.WriteAllText(file, "one", False)
         u.WriteAllText(file, "two", True)

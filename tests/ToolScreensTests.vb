@@ -3,25 +3,6 @@ Imports System.Drawing.Printing
 ''' <summary>Accounting, Appointments, the table XML maker, Search and the text editor, as Form1 opens them.</summary>
 Public Class ToolScreensTests
 
-    ' Form1 shown with XML and XAML writing on, its file My Documents\folder\name, the folder emptied.
-    Private Function Start(ByVal folder As String, ByVal name As String) As ObreRex.Form1
-        Ui.Options()
-        Dim f = Ui.Forms.Form1
-        f.Show()
-        f.ComboBox1.SelectedItem = "My Documents"
-        f.TextBox2.Text = folder
-        f.TextBox3.Text = name
-        f.TextBox7.Text = Ui.Docs & "\" & folder & "\"
-        If Directory.Exists(Ui.Docs & "/" & folder) Then Directory.Delete(Ui.Docs & "/" & folder, True)
-        Return f
-    End Function
-
-    ' Clicks a launcher on Form1's Launch Window tab.
-    Private Sub Launch(ByVal f As ObreRex.Form1, ByVal button As Button)
-        f.TabControl1.SelectedIndex = 0
-        Ui.Click(button)
-    End Sub
-
     ' Writes a file under My Documents, making its folder.
     Private Sub Put(ByVal name As String, ByVal text As String, Optional ByVal utf16 As Boolean = False)
         Directory.CreateDirectory(Path.GetDirectoryName(Ui.Docs & "/" & name))
@@ -31,8 +12,8 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub AccountingWritesSavesAndLoadsRecords()
         Ui.Run(Sub()
-                   Dim f = Start("acc", "ledger")
-                   Launch(f, f.Button10)
+                   Dim f = Ui.Start("acc", "ledger")
+                   Ui.Launch(f.Button10)
                    Dim a = Ui.Forms.Form9
                    a.TextBox1.Text = "Ann"
                    Ui.Click(a.Button1)
@@ -50,7 +31,7 @@ Public Class ToolScreensTests
 
                    a.Close()
                    a = Ui.Forms.Form9
-                   Launch(f, f.Button10)
+                   Ui.Launch(f.Button10)
                    a.TextBox6.Text = "1"
                    Ui.Click(a.Button4)
                    Assert.Equal({"1 May", "Deposit", "Bob", "50", "0", "50", "Ann"}, {a.TextBox2.Text, CStr(a.ComboBox1.SelectedItem), a.TextBox3.Text, a.TextBox4.Text, a.TextBox5.Text, a.TextBox9.Text, a.TextBox1.Text})
@@ -62,8 +43,8 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub AccountingCalculateAddsAndRemovesAndAsksForAnEmptyAmount()
         Ui.Run(Sub()
-                   Dim f = Start("acc", "ledger")
-                   Launch(f, f.Button10)
+                   Dim f = Ui.Start("acc", "ledger")
+                   Ui.Launch(f.Button10)
                    Dim a = Ui.Forms.Form9
                    a.TextBox9.Text = "100" : a.TextBox4.Text = "50" : a.TextBox5.Text = "20"
                    Ui.Click(a.Button7)
@@ -78,11 +59,11 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub AccountingMakesTableXmlFromTheSavedFile()
         Ui.Run(Sub()
-                   Dim f = Start("acct", "book")
+                   Dim f = Ui.Start("acct", "book")
                    Dim tx = {"1 May|Deposit|Bob|50|0|50", "2 May|Withdraw|Cy|0|20|30"}.Select(Function(r, k) New XElement("Transaction",
                        r.Split("|"c).Select(Function(v, j) New XElement({"Dat", "Type", "Person", "Add", "Remove", "Balance"}(j), New XAttribute("id", k + 1), v))))
                    Put("acct/book.xml", <Account><Type>Accounting</Type><Owner>Ann</Owner><%= tx %><Counter><Count>2</Count></Counter></Account>.ToString)
-                   Launch(f, f.Button10)
+                   Ui.Launch(f.Button10)
                    Ui.Click(Ui.Forms.Form9.Button6)
                    Dim t = XElement.Parse(Ui.Forms.Form13.RichTextBox1.Text)
                    Assert.Equal({"Accounting", "Ann", "2"}, {t.<Type>.Value, t.<Owner>.Value, t.<Counter>.<Count>.Value})
@@ -95,8 +76,8 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub AppointmentsWritesSavesAndLoadsDays()
         Ui.Run(Sub()
-                   Dim f = Start("apps", "may")
-                   Launch(f, f.Button11)
+                   Dim f = Ui.Start("apps", "may")
+                   Ui.Launch(f.Button11)
                    Dim a = Ui.Forms.Form11
                    a.ComboBox1.SelectedItem = "May" : a.TextBox1.Text = "2024"
                    Ui.Click(a.Button1)
@@ -114,7 +95,7 @@ Public Class ToolScreensTests
 
                    a.Close()
                    a = Ui.Forms.Form11
-                   Launch(f, f.Button11)
+                   Ui.Launch(f.Button11)
                    a.TextBox6.Text = "1"
                    Ui.Click(a.Button4)
                    Assert.Equal({"1/5/24", "9:00", "Dentist", "17:00", "Gym", "May", "2024"}, {a.TextBox15.Text, a.TextBox2.Text, a.TextBox3.Text, a.TextBox14.Text, a.TextBox13.Text, CStr(a.ComboBox1.SelectedItem), a.TextBox1.Text})
@@ -126,10 +107,10 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub AppointmentsTranscribesTheDaysAfterTheIdUpToTheEnd()
         Ui.Run(Sub()
-                   Dim f = Start("appt", "june")
+                   Dim f = Ui.Start("appt", "june")
                    Dim days = From i In {1, 2, 3} Select <Day><Date id=<%= i %>><%= i %>/6</Date><Entries><Tim1 id=<%= i %>>9:00</Tim1><App1 id=<%= i %>>Job <%= i %></App1></Entries></Day>
                    Put("appt/june.xml", <Appointments><Type>Appointments</Type><%= days %><Counter><Count>3</Count></Counter></Appointments>.ToString)
-                   Launch(f, f.Button11)
+                   Ui.Launch(f.Button11)
                    Dim a = Ui.Forms.Form11
                    a.CheckBox3.Checked = True
                    a.TextBox6.Text = "1" : a.TextBox8.Text = "3"
@@ -149,7 +130,7 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub TableMakerSavesAndOpensATableXmlFile()
         Ui.Run(Sub()
-                   Dim f = Start("tables", "people")
+                   Dim f = Ui.Start("tables", "people")
                    Ui.Click(f.TableXMLMakerReaderToolStripMenuItem)
                    Dim t = Ui.Forms.Form13
                    t.RichTextBox1.Text = ContactsTable
@@ -165,7 +146,7 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub TableMakerViewSetsTheTableRowForContactsAndSearchTables()
         Ui.Run(Sub()
-                   Dim f = Start("views", "people")
+                   Dim f = Ui.Start("views", "people")
                    Put("views/people.t.xml", ContactsTable)
                    Put("views/found.t.xml", "<search><Type>Search</Type><result id=""1""><Name>a.txt</Name></result></search>")
                    Put("views/week.t.xml", "<Timetable><Type>School Timetable</Type></Timetable>")
@@ -199,7 +180,7 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub SearchListsXmlTxtAndRtfFilesAsATable()
         Ui.Run(Sub()
-                   Dim f = Start("x", "x")
+                   Dim f = Ui.Start("x", "x")
                    Dim d = SearchFolder()
                    Ui.Click(f.SearchToolStripMenuItem)
                    Ui.Forms.Form18.TextBox1.Text = d
@@ -246,7 +227,7 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub TextEditorExportsAndImportsRtfTxtAndHtmlAndOpensTheBrowser()
         Ui.Run(Sub()
-                   Dim f = Start("texts", "note")
+                   Dim f = Ui.Start("texts", "note")
                    Ui.Click(f.TextEditorToolStripMenuItem)
                    Dim t = Ui.Forms.Form10
                    t.RichTextBox1.Text = "rich words"
@@ -275,7 +256,7 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub TextEditorPrintsALongTextOverSeveralPages()
         Ui.Run(Sub()
-                   Dim f = Start("x", "x")
+                   Dim f = Ui.Start("x", "x")
                    Ui.Click(f.TextEditorToolStripMenuItem)
                    Dim t = Ui.Forms.Form10
                    t.RichTextBox1.Text = String.Join(vbLf, Enumerable.Range(1, 300).Select(Function(i) "Line " & i))
@@ -301,7 +282,7 @@ Public Class ToolScreensTests
     <Fact>
     Public Sub TextEditorClearsTheTextAndTheHtmlApart()
         Ui.Run(Sub()
-                   Dim f = Start("x", "x")
+                   Dim f = Ui.Start("x", "x")
                    Ui.Click(f.TextEditorToolStripMenuItem)
                    Dim t = Ui.Forms.Form10
                    t.RichTextBox1.Text = "words"

@@ -54,6 +54,33 @@ Public Module Ui
         item.PerformClick()
     End Sub
 
+    ''' <summary>An empty folder of that name under the temp folder.</summary>
+    Public Function Scratch(ByVal name As String) As String
+        Dim dir As String = Path.Combine(Path.GetTempPath, "obrerex-" & name)
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
+        Directory.CreateDirectory(dir)
+        Return dir
+    End Function
+
+    ''' <summary>Shows Form1 with the options written and its editors set to My Documents\folder\name, that folder removed first.</summary>
+    Friend Function Start(ByVal folder As String, ByVal name As String, Optional ByVal Formatting As String = "Unchecked") As ObreRex.Form1
+        Options(Formatting:=Formatting)
+        Dim f = Forms.Form1
+        f.Show()
+        f.ComboBox1.SelectedItem = "My Documents"
+        f.TextBox2.Text = folder
+        f.TextBox3.Text = name
+        f.TextBox7.Text = Docs & "\" & folder & "\"
+        If Directory.Exists(Docs & "/" & folder) Then Directory.Delete(Docs & "/" & folder, True)
+        Return f
+    End Function
+
+    ''' <summary>Clicks a launcher on Form1's Launch Window tab, which must be showing for the click to count.</summary>
+    Public Sub Launch(ByVal button As Button)
+        Forms.Form1.TabControl1.SelectedIndex = 0
+        Click(button)
+    End Sub
+
     ''' <summary>Writes an options file so that Form1 starts with these choices and no message.</summary>
     Public Sub Options(Optional ByVal Xml As String = "Checked", Optional ByVal Xaml As String = "Checked", Optional ByVal Formatting As String = "Unchecked", Optional ByVal Smtp As String = "")
         Directory.CreateDirectory(Docs & "/XMLO")
