@@ -46,6 +46,16 @@ Public Class MainScreensTests
     End Sub
 
     <Fact>
+    Public Sub SaveWithNoPlaceChosenShowsTheFileNameMessageForXmlAndXaml()
+        Ui.Run(Sub()
+                   Dim f = Ui.Start("MainNoPlace", "notes")
+                   f.ComboBox1.SelectedItem = Nothing
+                   Ui.Click(f.SaveToolStripMenuItem)
+                   Assert.Equal({"Please enter a File Name", "Please enter a File Name"}, Ui.Messages)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OptionsSaveLoadAndApply()
         Ui.Run(Sub()
                    Dim f = Ui.Start("MainOpt", "x")

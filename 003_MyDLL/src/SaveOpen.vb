@@ -70,10 +70,8 @@ Public Class SaveOpen
                 MsgBox("Please enter a File Name and Extension", , "Welvera's XML Office")
             End Try
         Else
-            ' CreateDirectory sits outside the Try here, so a failure to create the folder reaches
-            ' the caller instead of showing the message.
-            My.Computer.FileSystem.CreateDirectory(Address)
             Try
+                My.Computer.FileSystem.CreateDirectory(Address)
                 Dim Path As String
                 Path = Address & "\" & FileName & ".xaml"
                 My.Computer.FileSystem.WriteAllText(Path, Source.Text, False, Encoding.Unicode)
