@@ -13,6 +13,7 @@ Public Class ScreenTests
                    Dim Info = ObreRex.My.MyProject.Application.Info
                    Assert.Equal("About " & Info.Title, a.Text)
                    Assert.Equal("Version " & Info.Version.ToString, a.LabelVersion.Text)
+                   Assert.Equal("Copyright © Welvera's XML Office", a.LabelCopyright.Text)
                    Ui.Click(a.OKButton)
                    Assert.True(a.IsDisposed)
                End Sub)
