@@ -59,6 +59,10 @@ Public Class LibraryTests
                    Assert.Equal({"1", "2"}, copied.Select(Function(x) x.<Name>.@id).ToArray)
                    Assert.Equal("Ann", copied(0).<Name>.Value)
                    Assert.Empty(Ui.Messages)
+                   ' An end below the start copies nothing.
+                   c.rtb.Clear()
+                   c.Transcribe(3, 1, file)
+                   Assert.Equal("", c.rtb.Text)
                    c.Transcribe(1, 1, file & ".missing")
                    Assert.Equal({"Choose a proper range."}, Ui.Messages)
                End Sub)
@@ -96,23 +100,21 @@ Public Class LibraryTests
 
     <Fact>
     Public Sub EmailContactsFinishAndLoad()
-        Dim before As String = Environment.CurrentDirectory
-        Dim dir As String = Ui.Scratch("email")
-        Directory.CreateDirectory(Path.Combine(dir, "C:"))
-        Try
-            Environment.CurrentDirectory = dir
-            Dim e As New LinqXmlData.EmailContacts
-            Dim src As String = e.WriteXml(1, "Ann", "Lee", "a@x", "", "").ToString & e.WriteXml(2, "Bob", "Ray", "b@x", "", "").ToString
-            Dim file As String = Path.Combine(dir, "mail.xml")
-            e.FinishXml(src, "2").Save(file)
-            Assert.Equal("Bob", e.LoadName("2", file).Value)
-            Assert.Equal("Ray", e.LoadSurname("2", file).Value)
-            Assert.Equal("a@x", e.LoadEmail1("1", file).Value)
-            Assert.Equal("", e.LoadEmail2("1", file).Value)
-            Assert.Equal("", e.LoadEmail3("3", file).Value)
-            Assert.Equal("2", e.LoadCount("1", file).Value)
-        Finally
-            Environment.CurrentDirectory = before
-        End Try
+        Dim e As New LinqXmlData.EmailContacts
+        Dim src As String = e.WriteXml(1, "Ann", "Lee", "a@x", "", "").ToString & e.WriteXml(2, "Bob", "Ray", "b@x", "", "").ToString
+        Dim file As String = Path.Combine(Ui.Scratch("email"), "mail.xml")
+        e.FinishXml(src, "2").Save(file)
+        Assert.Equal("Bob", e.LoadName("2", file).Value)
+        Assert.Equal("Ray", e.LoadSurname("2", file).Value)
+        Assert.Equal("a@x", e.LoadEmail1("1", file).Value)
+        Assert.Equal("", e.LoadEmail2("1", file).Value)
+        Assert.Equal("", e.LoadEmail3("3", file).Value)
+        Assert.Equal("2", e.LoadCount("1", file).Value)
+
+        ' The lists take the FlowDocument's namespace, so no empty xmlns is written for them.
+        Dim xaml = e.FinishXaml(e.WriteXaml(1, "Ann", "Lee", "a@x", "", "").ToString & e.WriteXaml(2, "Bob", "Ray", "b@x", "", "").ToString)
+        Dim ns As XNamespace = "http://schemas.microsoft.com/winfx/2006/xaml/presentation"
+        Assert.Equal(2, xaml.Elements(ns + "List").Count)
+        Assert.DoesNotContain("xmlns=""""", xaml.ToString)
     End Sub
 End Class

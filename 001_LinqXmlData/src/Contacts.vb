@@ -301,7 +301,7 @@ Public Class Contacts
     End Function
     ''' <summary>
     ''' Copies records InitialID through FinalID inclusive into rtb, loading each from Address.
-    ''' Transcribe(1, 3) writes 1, 2 and 3, and a FinalID of InitialID - 1 copies nothing. A failure
+    ''' Transcribe(1, 3) writes 1, 2 and 3, and a FinalID below InitialID copies nothing. A failure
     ''' while loading ends the copy with the records written so far left in rtb.
     ''' </summary>
     Public Sub Transcribe(ByVal InitialID As Integer, ByVal FinalID As Integer, ByVal Address As String)
@@ -309,7 +309,7 @@ Public Class Contacts
         Trans = FinalID
         Me.Address = Address
         Try
-            Do Until ID = Trans
+            Do Until ID >= Trans
                 ID += 1
                 LoadData(ID, Me.Address)
                 WriteData(ID)

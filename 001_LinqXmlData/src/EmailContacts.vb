@@ -37,9 +37,11 @@ Public Class EmailContacts
         ' Source holds several top-level fragments, and XElement.Load needs a single root, so they
         ' are wrapped in Root first; only Root's children are copied into the result.
         Dim Doc = "<Root>" + vbCr + Source + vbCr + "</Root>"
-        ' False means overwrite, so each call replaces the previous scratch file.
-        My.Computer.FileSystem.WriteAllText("C:\Temp.xml", Doc, False)
-        Scratch = XElement.Load("C:\Temp.xml")
+        ' Each call has its own scratch file in the user's temp folder, deleted once it is loaded.
+        Dim Temp As String = My.Computer.FileSystem.GetTempFileName()
+        My.Computer.FileSystem.WriteAllText(Temp, Doc, False)
+        Scratch = XElement.Load(Temp)
+        My.Computer.FileSystem.DeleteFile(Temp)
 
         ' Counter follows the contacts and is what LoadCount reads. Count is stored exactly as
         ' passed, with no check that it matches the number of contacts.
@@ -55,9 +57,12 @@ Public Class EmailContacts
     Public Function FinishXaml(ByVal Source As String) As XElement
 
         Dim Scratch, Final As XElement
-        Dim Doc = "<Root>" + vbCr + Source + vbCr + "</Root>"
-        My.Computer.FileSystem.WriteAllText("C:\Temp.xaml", Doc, False)
-        Scratch = XElement.Load("C:\Temp.xaml")
+        ' Root carries the FlowDocument namespace, so the fragments, written without one, take it.
+        Dim Doc = "<Root xmlns=""http://schemas.microsoft.com/winfx/2006/xaml/presentation"">" + vbCr + Source + vbCr + "</Root>"
+        Dim Temp As String = My.Computer.FileSystem.GetTempFileName()
+        My.Computer.FileSystem.WriteAllText(Temp, Doc, False)
+        Scratch = XElement.Load(Temp)
+        My.Computer.FileSystem.DeleteFile(Temp)
 
         Final = <FlowDocument xmlns="http://schemas.microsoft.com/winfx/2006/xaml/presentation">
                     <%= From el In Scratch.Elements _
