@@ -71,8 +71,15 @@ Public Class Form4To6Tests
         Assert.Equal(record(2), Shown())
         Assert.Empty(Ui.Messages)
 
+        ' Transcribe with an end below the start copies nothing.
+        f1.RichTextBox1.Clear()
+        C("TextBox8").Text = "1"
+        C("Button5").PerformClick()
+        Assert.Equal("", f1.RichTextBox1.Text)
+        C("TextBox6").Text = ""
+        C("Button2").PerformClick()
         f1.TextBox3.Text = "missing"
         C("Button4").PerformClick()
-        Assert.Equal({"No file has been loaded."}, Ui.Messages)
+        Assert.Equal({"Please insert the needed values", "No file has been loaded."}, Ui.Messages)
     End Sub
 End Class

@@ -44,9 +44,16 @@ Public Class Form7And16Tests
                    Ui.Click(f.ToolStripButton4)
                    Assert.Equal({"2", "Screws"}, {f.TextBox6.Text, f.TextBox3.Text})
 
+                   ' Transcribe with an end below the start copies nothing.
+                   Ui.Forms.Form1.RichTextBox1.Clear()
+                   f.TextBox8.Text = "1"
+                   Ui.Click(f.Button5)
+                   Assert.Equal("", Ui.Forms.Form1.RichTextBox1.Text)
+                   f.TextBox6.Text = ""
+                   Ui.Click(f.Button2)
                    Ui.Forms.Form1.TextBox3.Text = "missing"
                    Ui.Click(f.Button4)
-                   Assert.Equal({"No file has been loaded."}, Ui.Messages)
+                   Assert.Equal({"Please insert the needed values", "No file has been loaded."}, Ui.Messages)
                End Sub)
     End Sub
 
@@ -62,6 +69,10 @@ Public Class Form7And16Tests
                    f.TextBox4.Text = ""
                    Ui.Click(f.Button7)
                    Assert.Equal({"Please insert the needed values"}, Ui.Messages)
+                   ' Items added with none removed leave the balance as it was.
+                   f.TextBox4.Text = "5" : f.TextBox5.Text = ""
+                   Ui.Click(f.Button7)
+                   Assert.Equal("12", f.TextBox9.Text)
                End Sub)
     End Sub
 
@@ -75,6 +86,7 @@ Public Class Form7And16Tests
                        "<Counter><Count>1</Count></Counter></Stock>"
                    SaveFile("stocktable")
                    Ui.Launch(Ui.Forms.Form1.Button6)
+                   Ui.Forms.Form7.CheckBox1.Checked = False
                    Ui.Click(Ui.Forms.Form7.Button6)
                    Dim table = XElement.Parse(Ui.Forms.Form13.RichTextBox1.Text)
                    Assert.Equal("Stock Taking", table.Element("Type").Value)
@@ -125,9 +137,16 @@ Public Class Form7And16Tests
                    Ui.Click(f.ToolStripButton4)
                    Assert.Equal({"2", "Second text"}, {f.TextBox6.Text, f.TextBox4.Text})
 
+                   ' Transcribe with an end below the start copies nothing.
+                   Ui.Forms.Form1.RichTextBox1.Clear()
+                   f.TextBox8.Text = "1"
+                   Ui.Click(f.Button5)
+                   Assert.Equal("", Ui.Forms.Form1.RichTextBox1.Text)
+                   f.TextBox6.Text = ""
+                   Ui.Click(f.Button2)
                    Ui.Forms.Form1.TextBox3.Text = "missing"
                    Ui.Click(f.Button4)
-                   Assert.Equal({"No file has been loaded."}, Ui.Messages)
+                   Assert.Equal({"Please insert the needed values", "No file has been loaded."}, Ui.Messages)
                End Sub)
     End Sub
 

@@ -148,6 +148,9 @@ Public Class MainScreensTests
                    Assert.Equal("There are 2 record(s) in the XML file", c.Label7.Text)
                    Assert.Equal("Email Contacts Database - people", c.Text)
                    Assert.Empty(Ui.Messages)
+                   c.TextBox6.Text = ""
+                   Ui.Click(c.Button2)
+                   Assert.Equal({"Please insert the needed values"}, Ui.Messages)
                End Sub)
     End Sub
 
@@ -170,6 +173,11 @@ Public Class MainScreensTests
                    Dim x = XElement.Parse("<r>" & Ui.Forms.Form1.RichTextBox1.Text & "</r>")
                    Assert.Equal({"Name2", "Name3"}, Names(x, "Contact", "Name"))
                    Assert.Equal("3", c.TextBox6.Text)
+                   ' An end below the start copies nothing.
+                   c.TextBox8.Text = "1"
+                   Ui.Click(c.Button5)
+                   Assert.Equal(2, XElement.Parse("<r>" & Ui.Forms.Form1.RichTextBox1.Text & "</r>").Elements.Count)
+                   Assert.Empty(Ui.Messages)
                End Sub)
     End Sub
 
@@ -193,6 +201,9 @@ Public Class MainScreensTests
                    Assert.Equal("3", x.<Counter>.<Count>.Value)
                    Assert.Equal({"2", "Edited"}, {c.TextBox6.Text, c.TextBox1.Text})
                    Assert.Empty(Ui.Messages)
+                   Ui.Forms.Form1.TextBox3.Text = "missing"
+                   Ui.Click(c.ToolStripButton5)
+                   Assert.Equal({"Processing Failed!"}, Ui.Messages)
                End Sub)
     End Sub
 
@@ -200,6 +211,7 @@ Public Class MainScreensTests
     Public Sub ContactsMakeTableXml()
         Ui.Run(Sub()
                    Dim c = Contacts("MainC5", 2)
+                   c.CheckBox1.Checked = False
                    Ui.Click(c.Button7)
                    Dim t = XElement.Parse(Ui.Forms.Form13.RichTextBox1.Text)
                    Assert.Equal("Email Contacts", t.<Type>.Value)
@@ -224,6 +236,9 @@ Public Class MainScreensTests
                    Dim x = XElement.Parse("<r>" & Ui.Forms.Form1.RichTextBox1.Text & "</r>")
                    Assert.Equal({"Name3", "Name5", "Name2", "Name3"}, Names(x, "Contact", "Name"))
                    Assert.Equal({"1", "2", "3", "4"}, x.<Contact>.<Name>.Select(Function(e) e.@id))
+                   c.TextBox13.Text = "4-2"
+                   Ui.Click(c.Button9)
+                   Assert.Equal("4", c.TextBox6.Text)
                    Assert.Empty(Ui.Messages)
 
                    c.TextBox13.Text = "5"
@@ -266,8 +281,16 @@ Public Class MainScreensTests
                    Assert.Equal("Password Database - keys", p.Text)
                    p.CheckBox4.Checked = True
                    Ui.Click(p.Button4)
-                   Assert.Equal({"site1", "********"}, {p.TextBox1.Text, p.TextBox3.Text})
+                   Assert.Equal("*"c, p.TextBox3.PasswordChar)
+                   ' Saving a record while the passwords are hidden keeps every stored password.
+                   Ui.Click(p.ToolStripButton6)
+                   Assert.Equal({"pw1", "pw2"}, Names(XElement.Load(Ui.Docs & "/MainP1/keys.xml"), "Service", "Password"))
                    Assert.Empty(Ui.Messages)
+                   p.TextBox6.Text = ""
+                   Ui.Click(p.Button2)
+                   p.TextBox6.Text = "0" : p.TextBox8.Text = ""
+                   Ui.Click(p.Button5)
+                   Assert.Equal({"Please insert the needed values", "Choose a proper range."}, Ui.Messages)
                End Sub)
     End Sub
 
@@ -290,6 +313,9 @@ Public Class MainScreensTests
                    Assert.Equal("3", x.<Counter>.<Count>.Value)
                    Assert.Equal({"1", "new"}, {p.TextBox6.Text, p.TextBox3.Text})
                    Assert.Empty(Ui.Messages)
+                   Ui.Forms.Form1.TextBox3.Text = "missing"
+                   Ui.Click(p.ToolStripButton6)
+                   Assert.Equal({"Processing Failed!"}, Ui.Messages)
                End Sub)
     End Sub
 
@@ -297,6 +323,7 @@ Public Class MainScreensTests
     Public Sub PasswordsMakeTableXml()
         Ui.Run(Sub()
                    Dim p = Passwords("MainP3", 2)
+                   p.CheckBox1.Checked = False
                    Ui.Click(p.Button7)
                    Dim t = XElement.Parse(Ui.Forms.Form13.RichTextBox1.Text)
                    Assert.Equal("Passwords", t.<Type>.Value)

@@ -37,6 +37,9 @@ Public Class ToolScreensTests
                    Assert.Equal({"1 May", "Deposit", "Bob", "50", "0", "50", "Ann"}, {a.TextBox2.Text, CStr(a.ComboBox1.SelectedItem), a.TextBox3.Text, a.TextBox4.Text, a.TextBox5.Text, a.TextBox9.Text, a.TextBox1.Text})
                    Assert.Equal("There are 2 record(s) in the XML file", a.Label7.Text)
                    Assert.Empty(Ui.Messages)
+                   a.TextBox6.Text = ""
+                   Ui.Click(a.Button2)
+                   Assert.Equal({"Please insert the needed values"}, Ui.Messages)
                End Sub)
     End Sub
 
@@ -53,6 +56,14 @@ Public Class ToolScreensTests
                    Ui.Click(a.Button7)
                    Assert.Equal({"Please insert the needed values"}, Ui.Messages)
                    Assert.Equal("130", a.TextBox9.Text)
+                   ' A deposit with no withdrawal leaves the balance as it was, so pressing again
+                   ' once both are filled adds the deposit once.
+                   a.TextBox4.Text = "50" : a.TextBox5.Text = ""
+                   Ui.Click(a.Button7)
+                   Assert.Equal("130", a.TextBox9.Text)
+                   a.TextBox5.Text = "20"
+                   Ui.Click(a.Button7)
+                   Assert.Equal("160", a.TextBox9.Text)
                End Sub)
     End Sub
 
@@ -64,11 +75,18 @@ Public Class ToolScreensTests
                        r.Split("|"c).Select(Function(v, j) New XElement({"Dat", "Type", "Person", "Add", "Remove", "Balance"}(j), New XAttribute("id", k + 1), v))))
                    Put("acct/book.xml", <Account><Type>Accounting</Type><Owner>Ann</Owner><%= tx %><Counter><Count>2</Count></Counter></Account>.ToString)
                    Ui.Launch(f.Button10)
+                   Ui.Forms.Form9.CheckBox1.Checked = False
                    Ui.Click(Ui.Forms.Form9.Button6)
                    Dim t = XElement.Parse(Ui.Forms.Form13.RichTextBox1.Text)
                    Assert.Equal({"Accounting", "Ann", "2"}, {t.<Type>.Value, t.<Owner>.Value, t.<Counter>.<Count>.Value})
                    Assert.Equal({"1", "2"}, t.<Transaction>.Select(Function(e) e.@id))
                    Assert.Equal({"2 May", "Withdraw", "Cy", "0", "20", "30"}, t.<Transaction>(1).Elements.Select(Function(e) e.Value))
+                   Assert.Empty(Ui.Messages)
+                   ' Transcribe stops at the end written with a leading zero.
+                   Dim a = Ui.Forms.Form9
+                   a.CheckBox1.Checked = True : a.TextBox6.Text = "0" : a.TextBox8.Text = "02"
+                   Ui.Click(a.Button5)
+                   Assert.Equal({"1", "2"}, XElement.Parse("<R>" & f.RichTextBox1.Text & "</R>").<Transaction>.<Dat>.Select(Function(e) e.@id))
                    Assert.Empty(Ui.Messages)
                End Sub)
     End Sub
@@ -101,6 +119,9 @@ Public Class ToolScreensTests
                    Assert.Equal({"1/5/24", "9:00", "Dentist", "17:00", "Gym", "May", "2024"}, {a.TextBox15.Text, a.TextBox2.Text, a.TextBox3.Text, a.TextBox14.Text, a.TextBox13.Text, CStr(a.ComboBox1.SelectedItem), a.TextBox1.Text})
                    Assert.Equal("There are 2 record(s) in the XML file", a.Label7.Text)
                    Assert.Empty(Ui.Messages)
+                   a.TextBox6.Text = ""
+                   Ui.Click(a.Button2)
+                   Assert.Equal({"Please insert the needed values"}, Ui.Messages)
                End Sub)
     End Sub
 
@@ -118,6 +139,10 @@ Public Class ToolScreensTests
                    Dim x = XElement.Parse("<R>" & f.RichTextBox1.Text & "</R>")
                    Assert.Equal({"2:2/6", "3:3/6"}, x.<Day>.<Date>.Select(Function(e) e.@id & ":" & e.Value))
                    Assert.Equal({"Job 2", "Job 3"}, x.<Day>.<Entries>.<App1>.Select(Function(e) e.Value))
+                   ' An end below the start copies nothing.
+                   a.TextBox8.Text = "1"
+                   Ui.Click(a.Button5)
+                   Assert.Equal(2, XElement.Parse("<R>" & f.RichTextBox1.Text & "</R>").<Day>.Count)
                    Assert.Empty(Ui.Messages)
                    a.TextBox6.Text = "x"
                    Ui.Click(a.Button5)

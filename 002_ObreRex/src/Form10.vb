@@ -655,6 +655,7 @@ b
 
         'Detects the end of the page
         e.HasMorePages = (stringToPrint.Length > 0)
+        pdFont.Dispose()
 
     End Sub
 

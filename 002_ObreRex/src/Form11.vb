@@ -62,7 +62,11 @@ Public Class Form11
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        WriteData()
+        Try
+            WriteData()
+        Catch ex As Exception
+            MsgBox("Please insert the needed values")
+        End Try
     End Sub
     ''' <summary>
     ''' Every element of a day carries the same id attribute, and LoadData matches on it. IDs must
@@ -253,10 +257,9 @@ Public Class Form11
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Try
-            ' The comparison is textual, so the end ID must be written as the counter will show
-            ' it, for example "5" and not "05". Starting at 2 with an end of 5 transcribes records
-            ' 3, 4 and 5.
-            Do Until TextBox6.Text = TextBox8.Text
+            ' The IDs are compared as numbers, so "05" ends at 5, and an end at or below the
+            ' start copies nothing. Starting at 2 with an end of 5 transcribes records 3, 4 and 5.
+            Do Until CInt(TextBox6.Text) >= CInt(TextBox8.Text)
                 ' The loop advances the ID itself. Leaving Auto ID on would advance it a second
                 ' time in WriteData and write each record under the wrong ID.
                 CheckBox3.CheckState = CheckState.Unchecked

@@ -49,7 +49,11 @@ Public Class Form2
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        WriteData(CInt(TextBox6.Text), TextBox10.Text)
+        Try
+            WriteData(CInt(TextBox6.Text), TextBox10.Text)
+        Catch ex As Exception
+            MsgBox("Please insert the needed values")
+        End Try
     End Sub
 
     Public Sub EndFile(ByVal IDBox As String)
@@ -86,12 +90,12 @@ Public Class Form2
 
     ''' <summary>
     ''' Copies records TextBox6 + 1 through TextBox8, one at a time. A start of 0 and an end of 3
-    ''' copies records 1, 2 and 3. The stop test compares text, so the end value must be written the
-    ''' same way the ID box shows it.
+    ''' copies records 1, 2 and 3. The stop test compares numbers, so an end at or below the start
+    ''' copies nothing.
     ''' </summary>
     Private Sub Transcribe()
         Try
-            Do Until TextBox6.Text = TextBox8.Text
+            Do Until CInt(TextBox6.Text) >= CInt(TextBox8.Text)
                 ' Auto ID is cleared so WriteData keeps the loaded ID and does not add one again.
                 CheckBox3.CheckState = CheckState.Unchecked
                 Dim TranscribeInt As Integer = CInt(TextBox6.Text)
@@ -185,14 +189,12 @@ Public Class Form2
 
             Dim IDNumber = TextBox6.Text
 
-            ' The counter and the closing tag are added only when Write Xml is checked.
-            If CheckBox1.Checked = True Then
-                Dim Counter = <Counter>
-                                  <Count><%= IDNumber %></Count>
-                              </Counter>
-                Dim XDocCount = Counter
-                Form13.RichTextBox1.Text = Form13.RichTextBox1.Text + XDocCount.ToString + vbCr + "</Contacts>"
-            End If
+            ' The counter and the closing tag are always added, as the opening tag is.
+            Dim Counter = <Counter>
+                              <Count><%= IDNumber %></Count>
+                          </Counter>
+            Dim XDocCount = Counter
+            Form13.RichTextBox1.Text = Form13.RichTextBox1.Text + XDocCount.ToString + vbCr + "</Contacts>"
         Catch ex As Exception
             MsgBox("Processing Failed!")
         End Try
@@ -233,7 +235,7 @@ Public Class Form2
             ' Input with no "-" fails at NumArray(1) and shows the failure message.
             Dim StartRange As Integer = CDbl(NumArray(0)) - 1
             Dim EndRange As Integer = CInt(NumArray(1))
-            While StartRange <> EndRange
+            While StartRange < EndRange
                 StartRange = StartRange + 1
                 TextBox6.Text = StartRange
                 LoadData()
@@ -255,38 +257,42 @@ Public Class Form2
         Dim IDNumber As String
         CheckBox3.CheckState = CheckState.Unchecked
         If CheckBox1.Checked = True Then
-            Dim XDoc = XElement.Load(Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
-            Dim XDocEl = <root><%= From el In XDoc.Elements("Counter").Elements("Count") Select el %></root>
-            Dim XDocEls As String = XDocEl
+            Try
+                Dim XDoc = XElement.Load(Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
+                Dim XDocEl = <root><%= From el In XDoc.Elements("Counter").Elements("Count") Select el %></root>
+                Dim XDocEls As String = XDocEl
 
-            Form1.RichTextBox1.Clear()
-            TextBox6.Text = "0"
-            LoadData()
+                Form1.RichTextBox1.Clear()
+                TextBox6.Text = "0"
+                LoadData()
 
-            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + "<Contacts>" + vbCr + "<Type>Email Contacts</Type>" + vbCr
+                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + "<Contacts>" + vbCr + "<Type>Email Contacts</Type>" + vbCr
 
-            TextBox8.Text = XDocEls
+                TextBox8.Text = XDocEls
 
-            Transcribe()
+                Transcribe()
 
-            ' After Transcribe the ID box equals the old count, so this gives the ID of the new
-            ' record.
-            TextBox6.Text = CInt(TextBox6.Text) + 1
-            LoadData()
-            WriteData(CInt(TextBox6.Text), TextBox10.Text)
+                ' After Transcribe the ID box equals the old count, so this gives the ID of the new
+                ' record.
+                TextBox6.Text = CInt(TextBox6.Text) + 1
+                LoadData()
+                WriteData(CInt(TextBox6.Text), TextBox10.Text)
 
-            IDNumber = TextBox6.Text
+                IDNumber = TextBox6.Text
 
-            Dim Counter = <Counter>
-                              <Count><%= IDNumber %></Count>
-                          </Counter>
-            Dim XDocCount = Counter
+                Dim Counter = <Counter>
+                                  <Count><%= IDNumber %></Count>
+                              </Counter>
+                Dim XDocCount = Counter
 
-            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + XDocCount.ToString + vbCr + "</Contacts>"
-            Form1.Save()
-            Form1.Open()
-            Nav.GoToLast(TextBox6, Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
-            LoadData()
+                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + XDocCount.ToString + vbCr + "</Contacts>"
+                Form1.Save()
+                Form1.Open()
+                Nav.GoToLast(TextBox6, Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
+                LoadData()
+            Catch ex As Exception
+                MsgBox("Processing Failed!")
+            End Try
         End If
 
     End Sub
@@ -299,50 +305,54 @@ Public Class Form2
         Dim IDNumber As Integer
         CheckBox3.CheckState = CheckState.Unchecked
         If CheckBox1.Checked = True Then
-            Dim XDoc = XElement.Load(Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
-            Dim XDocEl = <root><%= From el In XDoc.Elements("Counter").Elements("Count") Select el %></root>
-            Dim XDocEls As String = XDocEl
+            Try
+                Dim XDoc = XElement.Load(Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
+                Dim XDocEl = <root><%= From el In XDoc.Elements("Counter").Elements("Count") Select el %></root>
+                Dim XDocEls As String = XDocEl
 
-            Form1.RichTextBox1.Clear()
-            ' This must run before LoadData, which overwrites the text boxes with stored values.
-            ' The buffer was just cleared, so it holds only the edited record.
-            WriteData(CInt(TextBox6.Text), TextBox10.Text)
+                Form1.RichTextBox1.Clear()
+                ' This must run before LoadData, which overwrites the text boxes with stored values.
+                ' The buffer was just cleared, so it holds only the edited record.
+                WriteData(CInt(TextBox6.Text), TextBox10.Text)
 
-            IDNumber = CInt(TextBox6.Text)
-            My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\XMLO\temp.txt", Form1.RichTextBox1.Text, False)
+                IDNumber = CInt(TextBox6.Text)
+                My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\XMLO\temp.txt", Form1.RichTextBox1.Text, False)
 
-            Form1.RichTextBox1.Clear()
+                Form1.RichTextBox1.Clear()
 
-            TextBox6.Text = "0"
+                TextBox6.Text = "0"
 
-            LoadData()
-            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + "<Contacts>" + vbCr + "<Type>Email Contacts</Type>" + vbCr
+                LoadData()
+                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + "<Contacts>" + vbCr + "<Type>Email Contacts</Type>" + vbCr
 
-            ' Transcribe copies the records after TextBox6 up to TextBox8, so ending at ID - 1
-            ' stops just short of the edited record.
-            TextBox8.Text = CStr(IDNumber - 1)
-            Transcribe()
+                ' Transcribe copies the records after TextBox6 up to TextBox8, so ending at ID - 1
+                ' stops just short of the edited record.
+                TextBox8.Text = CStr(IDNumber - 1)
+                Transcribe()
 
-            Dim SaveText As String = My.Computer.FileSystem.ReadAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\XMLO\temp.txt")
-            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + vbCr + SaveText
-            ' Transcribe resumes after the edited ID, which skips the stored copy of that record.
-            TextBox6.Text = IDNumber
+                Dim SaveText As String = My.Computer.FileSystem.ReadAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\XMLO\temp.txt")
+                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + vbCr + SaveText
+                ' Transcribe resumes after the edited ID, which skips the stored copy of that record.
+                TextBox6.Text = IDNumber
 
-            TextBox8.Text = XDocEls
-            Transcribe()
+                TextBox8.Text = XDocEls
+                Transcribe()
 
-            ' The record count does not change, so the counter read from the file is written back
-            ' as it was.
-            Dim Counter = <Counter>
-                              <Count><%= XDocEls %></Count>
-                          </Counter>
-            Dim XDocCount = Counter
+                ' The record count does not change, so the counter read from the file is written back
+                ' as it was.
+                Dim Counter = <Counter>
+                                  <Count><%= XDocEls %></Count>
+                              </Counter>
+                Dim XDocCount = Counter
 
-            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + XDocCount.ToString + vbCr + "</Contacts>"
-            Form1.Save()
-            Form1.Open()
-            TextBox6.Text = IDNumber
-            LoadData()
+                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + XDocCount.ToString + vbCr + "</Contacts>"
+                Form1.Save()
+                Form1.Open()
+                TextBox6.Text = IDNumber
+                LoadData()
+            Catch ex As Exception
+                MsgBox("Processing Failed!")
+            End Try
         End If
     End Sub
 End Class

@@ -62,7 +62,11 @@ Public Class Form3
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        WriteData()
+        Try
+            WriteData()
+        Catch ex As Exception
+            MsgBox("Please insert the needed values")
+        End Try
     End Sub
 
     Private Sub LoadData()
@@ -82,9 +86,8 @@ Public Class Form3
 
             columns = New XElement("Root", From el In doc.Elements("Service").Elements("Password") Where el.Attribute("id") = ID Select el)
             Me.TextBox3.Text = columns
-            If CheckBox4.Checked = True Then
-                TextBox3.Text = "********"
-            End If
+            ' The box only draws the password hidden, so the text written back is still the password.
+            TextBox3.PasswordChar = If(CheckBox4.Checked, "*"c, ControlChars.NullChar)
 
             Dim C As XElement = New XElement("Root", From el In doc.Elements("Counter").Elements("Count") Select el)
             Dim L As String = C
@@ -104,7 +107,7 @@ Public Class Form3
     Sub Transcribe()
         Try
             Dim i As Integer
-            While TextBox6.Text <> TextBox8.Text
+            While CInt(TextBox6.Text) < CInt(TextBox8.Text)
                 CheckBox3.CheckState = CheckState.Unchecked
                 i = CInt(TextBox6.Text)
                 i += 1
@@ -178,11 +181,9 @@ Public Class Form3
                 Form13.RichTextBox1.Text = Form13.RichTextBox1.Text + B.ToString() + vbCr
             End While
             Dim ID2 As String = TextBox6.Text
-            If CheckBox1.Checked = True Then
-                Dim doc3 As New XElement("Counter", New XElement("Count", ID2))
-                Dim C As XElement = doc3
-                Form13.RichTextBox1.Text = Form13.RichTextBox1.Text + C.ToString() + vbCr + "</Passwords>"
-            End If
+            Dim doc3 As New XElement("Counter", New XElement("Count", ID2))
+            Dim C As XElement = doc3
+            Form13.RichTextBox1.Text = Form13.RichTextBox1.Text + C.ToString() + vbCr + "</Passwords>"
         Catch ex As Exception
             MsgBox("Processing Failed!")
         End Try
@@ -192,68 +193,76 @@ Public Class Form3
         Dim A As Integer
         CheckBox3.CheckState = CheckState.Unchecked
         If CheckBox1.Checked = True Then
-            Dim doc As XElement = XElement.Load(Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
-            Dim columns As XElement
-            columns = New XElement("root", From el In doc.Elements("Counter").Elements("Count") Select el)
-            Dim F As String = columns
-            Form1.RichTextBox1.Clear()
-            TextBox6.Text = "0"
-            LoadData()
-            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + "<Passwords>" + vbCr + "<Type>Passwords</Type>" + vbCr
-            TextBox8.Text = F
-            Transcribe()
-            Dim P As String = TextBox6.Text
-            P = TextBox6.Text
-            A = CInt(P)
-            A = A + 1
-            P = CStr(A)
-            TextBox6.Text = P
-            LoadData()
-            WriteData()
-            Dim Str As String = TextBox6.Text
-            Dim doc2 As New XElement("Counter", New XElement("Count", Str))
-            Dim B As XElement = doc2
-            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + B.ToString() + vbCr + "</Passwords>"
-            Form1.Save()
-            Form1.Open()
-            Nav.GoToLast(TextBox6, Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
-            LoadData()
+            Try
+                Dim doc As XElement = XElement.Load(Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
+                Dim columns As XElement
+                columns = New XElement("root", From el In doc.Elements("Counter").Elements("Count") Select el)
+                Dim F As String = columns
+                Form1.RichTextBox1.Clear()
+                TextBox6.Text = "0"
+                LoadData()
+                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + "<Passwords>" + vbCr + "<Type>Passwords</Type>" + vbCr
+                TextBox8.Text = F
+                Transcribe()
+                Dim P As String = TextBox6.Text
+                P = TextBox6.Text
+                A = CInt(P)
+                A = A + 1
+                P = CStr(A)
+                TextBox6.Text = P
+                LoadData()
+                WriteData()
+                Dim Str As String = TextBox6.Text
+                Dim doc2 As New XElement("Counter", New XElement("Count", Str))
+                Dim B As XElement = doc2
+                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + B.ToString() + vbCr + "</Passwords>"
+                Form1.Save()
+                Form1.Open()
+                Nav.GoToLast(TextBox6, Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
+                LoadData()
+            Catch ex As Exception
+                MsgBox("Processing Failed!")
+            End Try
         End If
     End Sub
 
     Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
         CheckBox3.CheckState = CheckState.Unchecked
         If CheckBox1.Checked = True Then
-            Dim doc As XElement = XElement.Load(Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
-            Dim columns As XElement
-            columns = New XElement("root", From el In doc.Elements("Counter").Elements("Count") Select el)
-            Dim F As String = columns
-            Form1.RichTextBox1.Clear()
-            WriteData()
-            Dim A As Integer = CInt(TextBox6.Text)
+            Try
+                Dim doc As XElement = XElement.Load(Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
+                Dim columns As XElement
+                columns = New XElement("root", From el In doc.Elements("Counter").Elements("Count") Select el)
+                Dim F As String = columns
+                Form1.RichTextBox1.Clear()
+                WriteData()
+                Dim A As Integer = CInt(TextBox6.Text)
 
-            My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\XMLO\temp.txt", Form1.RichTextBox1.Text, False)
-            Form1.RichTextBox1.Clear()
-            TextBox6.Text = "0"
-            LoadData()
-            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + "<Passwords>" + vbCr + "<Type>Passwords</Type>" + vbCr
-            TextBox8.Text = (CInt(A) - 1)
-            Transcribe()
-            Dim Text As String
+                My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\XMLO\temp.txt", Form1.RichTextBox1.Text, False)
+                Form1.RichTextBox1.Clear()
+                TextBox6.Text = "0"
+                LoadData()
+                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + "<Passwords>" + vbCr + "<Type>Passwords</Type>" + vbCr
+                TextBox8.Text = (CInt(A) - 1)
+                Transcribe()
+                Dim Text As String
 
-            Text = My.Computer.FileSystem.ReadAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\XMLO\temp.txt")
-            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + vbCr + Text
-            TextBox6.Text = A
-            TextBox8.Text = F
-            Transcribe()
+                Text = My.Computer.FileSystem.ReadAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\XMLO\temp.txt")
+                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + vbCr + Text
+                TextBox6.Text = A
+                TextBox8.Text = F
+                Transcribe()
 
-            Dim doc2 As New XElement("Counter", New XElement("Count", F))
-            Dim B As XElement = doc2
-            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + B.ToString() + vbCr + "</Passwords>"
-            Form1.Save()
-            Form1.Open()
-            TextBox6.Text = CStr(A)
-            LoadData()
+                Dim doc2 As New XElement("Counter", New XElement("Count", F))
+                Dim B As XElement = doc2
+                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + B.ToString() + vbCr + "</Passwords>"
+                Form1.Save()
+                Form1.Open()
+                TextBox6.Text = CStr(A)
+                LoadData()
+            Catch ex As Exception
+                MsgBox("Processing Failed!")
+            End Try
         End If
 
 

@@ -39,7 +39,11 @@ Public Class Form5
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        WriteData()
+        Try
+            WriteData()
+        Catch ex As Exception
+            MsgBox("Please insert the needed values")
+        End Try
     End Sub
 
     ''' <summary>
@@ -114,9 +118,9 @@ Public Class Form5
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Try
-            ' The comparison is textual, so the end ID must be written as the counter shows it,
-            ' for example "5" and not "05".
-            Do Until TextBox6.Text = TextBox8.Text
+            ' The IDs are compared as numbers, so "05" ends at 5, and an end at or below the
+            ' start copies nothing.
+            Do Until CInt(TextBox6.Text) >= CInt(TextBox8.Text)
                 ' The loop advances the ID itself, so Auto ID is turned off for WriteData.
                 CheckBox3.CheckState = CheckState.Unchecked
                 Dim a As Integer = TextBox6.Text

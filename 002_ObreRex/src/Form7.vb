@@ -75,28 +75,33 @@ Public Class Form7
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         ' Adds the items added and takes off the items removed on the balance.
 
+        Dim Balance As String = TextBox9.Text
         Try
 
-            ' Add runs before Remove, so if Remove fails the added amount is already in the
-            ' balance.
+            ' Add runs before Remove; if Remove fails the balance is put back as it was.
             Add()
             Remove()
 
         Catch ex As Exception
+            TextBox9.Text = Balance
             MsgBox("Please insert the needed values")
         End Try
 
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        WriteData()
+        Try
+            WriteData()
+        Catch ex As Exception
+            MsgBox("Please insert the needed values")
+        End Try
     End Sub
 
     Private Sub WriteData()
 
         Dim ReData As Integer = 0
 
-        ' A non-numeric ID throws here, and WriteData has no handler.
+        ' A non-numeric ID throws here; WriteData has no handler, and its callers catch it.
         ReData = TextBox6.Text
         Dim Date_u As String = TextBox2.Text
         Dim Item_u As String = TextBox3.Text
@@ -190,9 +195,9 @@ Public Class Form7
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Try
-            ' The comparison is textual, so the end ID must be written as the counter shows it,
-            ' for example "5" and not "05".
-            Do Until TextBox6.Text = TextBox8.Text
+            ' The IDs are compared as numbers, so "05" ends at 5, and an end at or below the
+            ' start copies nothing.
+            Do Until CInt(TextBox6.Text) >= CInt(TextBox8.Text)
                 ' The loop advances the ID itself, so Auto ID is turned off for WriteData.
                 CheckBox3.CheckState = CheckState.Unchecked
                 Dim a As Integer = TextBox6.Text
@@ -249,8 +254,8 @@ Public Class Form7
             ' An empty Count fails here and ends in "Processing Failed!".
             y = XDocCount
 
-            ' The start tag is always written, but the Counter and closing tag only with Write Xml
-            ' checked. Form13's text is appended to, not cleared.
+            ' The start tag, the Counter and the closing tag are always written. Form13's text is
+            ' appended to, not cleared.
             Form13.RichTextBox1.Text += "<Stock>" & ControlChars.Cr & "<Type>Stock Taking</Type>" & ControlChars.Cr
 
             ' IDs 1 through Count are loaded in turn.
@@ -280,12 +285,8 @@ Public Class Form7
             End While
 
             Dim Data_Imputed As String = TextBox6.Text
-            If CheckBox1.Checked Then
-
-                Dim X10 = <Counter><Count><%= Data_Imputed %></Count></Counter>
-                Form13.RichTextBox1.Text += X10.ToString & ControlChars.Cr & "</Stock>"
-
-            End If
+            Dim X10 = <Counter><Count><%= Data_Imputed %></Count></Counter>
+            Form13.RichTextBox1.Text += X10.ToString & ControlChars.Cr & "</Stock>"
 
         Catch ex As Exception
             MsgBox("Processing Failed!")

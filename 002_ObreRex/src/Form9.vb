@@ -85,22 +85,27 @@ Public Class Form9
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         'Purpose of this button is to calculate items with the use of either deposit balance or withdraw ballance
 
+        Dim Balance As String = TextBox9.Text
         Try
 
-            ' Add runs before Remove, so if Remove fails the added amount is already in the
-            ' balance. Example: balance 100, added 50, removed 20 gives 130; pressing again gives
-            ' 160.
+            ' Add runs before Remove; if Remove fails the balance is put back as it was. Example:
+            ' balance 100, added 50, removed 20 gives 130; pressing again gives 160.
             Add()
             Remove()
 
         Catch ex As Exception
+            TextBox9.Text = Balance
             MsgBox("Please insert the needed values")
         End Try
 
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        WriteData()
+        Try
+            WriteData()
+        Catch ex As Exception
+            MsgBox("Please insert the needed values")
+        End Try
     End Sub
 
     Private Sub WriteData()
@@ -108,8 +113,7 @@ Public Class Form9
 
         Dim ReData As Integer = 0
 
-        ' A non-numeric ID throws here, and WriteData has no handler, so from Button2 the error is
-        ' not caught.
+        ' A non-numeric ID throws here; WriteData has no handler, and its callers catch it.
         ReData = TextBox6.Text
         Dim Date_u As String = TextBox2.Text
         Dim DoT As String = ComboBox1.SelectedItem
@@ -222,9 +226,9 @@ Public Class Form9
 
         Try
 
-            ' The loop stops only when the two texts are identical. TextBox8 must hold a number
-            ' above the start, written as the counter prints it, e.g. "5" not "05".
-            While TextBox6.Text <> TextBox8.Text  'Checks to see if the number matches
+            ' The IDs are compared as numbers, so "05" ends at 5, and an end at or below the
+            ' start copies nothing.
+            While CInt(TextBox6.Text) < CInt(TextBox8.Text)  'Checks to see if the end is reached
 
                 ' Unchecked so WriteData does not raise the ID a second time after the step below.
                 CheckBox3.CheckState = CheckState.Unchecked 'Make sour the automate ID is unchecked
@@ -295,9 +299,8 @@ Public Class Form9
             dec = TextBox7.Text
             rerun5 = TextBox1.Text
             Dim OwnerEle As XElement = <Owner><%= rerun5 %></Owner>
-            ' The start tag is always written, but the Counter and closing tag only with Write Xml
-            ' checked. Form13's text is appended to, not cleared, so each press adds another
-            ' Account.
+            ' The start tag, the Counter and the closing tag are always written. Form13's text is
+            ' appended to, not cleared, so each press adds another Account.
             Form13.RichTextBox1.Text += "<Account>" & ControlChars.Cr & "<Type>Accounting</Type>" & ControlChars.Cr & OwnerEle.ToString & ControlChars.Cr
 
             ' IDs 1 through Count are loaded in turn. An ID missing from the file gives a record
@@ -330,12 +333,8 @@ Public Class Form9
             End While
 
             Dim Data_Imputed As String = TextBox6.Text
-            If CheckBox1.Checked Then
-
-                Dim X10 = <Counter><Count><%= Data_Imputed %></Count></Counter>
-                Form13.RichTextBox1.Text += X10.ToString & ControlChars.Cr & "</Account>"
-
-            End If
+            Dim X10 = <Counter><Count><%= Data_Imputed %></Count></Counter>
+            Form13.RichTextBox1.Text += X10.ToString & ControlChars.Cr & "</Account>"
 
         Catch ex As Exception
             MsgBox("Processing Failed!")
