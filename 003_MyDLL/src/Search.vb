@@ -63,6 +63,7 @@ Public Class Search
         ' Append False overwrites any file already at SaveLocation. With no matches, the report
         ' still holds the search and Type elements.
         My.Computer.FileSystem.WriteAllText(SaveLocation, obj.Text, False)
+        obj.Dispose()
         Dim chck As XElement
         ' Loading throws if the written text is not well-formed XML. Writing chck.ToString back
         ' replaces the vbCr breaks with indented formatting.
@@ -120,6 +121,7 @@ Public Class Search
         Next
         obj.Text += "</search>"
         My.Computer.FileSystem.WriteAllText(SaveLocation, obj.Text, False)
+        obj.Dispose()
         Dim chck As XElement
         chck = XElement.Load(SaveLocation)
         My.Computer.FileSystem.WriteAllText(SaveLocation, chck.ToString, False)
