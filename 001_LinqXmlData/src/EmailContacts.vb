@@ -34,14 +34,11 @@ Public Class EmailContacts
     Public Function FinishXml(ByVal Source As String, Count As String) As XElement
 
         Dim Scratch, Final As XElement
-        ' Source holds several top-level fragments, and XElement.Load needs a single root, so they
+        ' Source holds several top-level fragments, and XElement.Parse needs a single root, so they
         ' are wrapped in Root first; only Root's children are copied into the result.
         Dim Doc = "<Root>" + vbCr + Source + vbCr + "</Root>"
-        ' Each call has its own scratch file in the user's temp folder, deleted once it is loaded.
-        Dim Temp As String = My.Computer.FileSystem.GetTempFileName()
-        My.Computer.FileSystem.WriteAllText(Temp, Doc, False)
-        Scratch = XElement.Load(Temp)
-        My.Computer.FileSystem.DeleteFile(Temp)
+        ' The text is parsed where it stands, so no scratch file is written.
+        Scratch = XElement.Parse(Doc)
 
         ' Counter follows the contacts and is what LoadCount reads. Count is stored exactly as
         ' passed, with no check that it matches the number of contacts.
@@ -59,10 +56,7 @@ Public Class EmailContacts
         Dim Scratch, Final As XElement
         ' Root carries the FlowDocument namespace, so the fragments, written without one, take it.
         Dim Doc = "<Root xmlns=""http://schemas.microsoft.com/winfx/2006/xaml/presentation"">" + vbCr + Source + vbCr + "</Root>"
-        Dim Temp As String = My.Computer.FileSystem.GetTempFileName()
-        My.Computer.FileSystem.WriteAllText(Temp, Doc, False)
-        Scratch = XElement.Load(Temp)
-        My.Computer.FileSystem.DeleteFile(Temp)
+        Scratch = XElement.Parse(Doc)
 
         Final = <FlowDocument xmlns="http://schemas.microsoft.com/winfx/2006/xaml/presentation">
                     <%= From el In Scratch.Elements _
