@@ -1,6 +1,6 @@
 Public Class Contacts
 
-    'nUTILITY VARIABLES
+    'UTILITY VARIABLES
     Dim Types As New Types
 
     'Did you know that if you wish to receive values from this class, you have to declare the variables as public? Hence 'Public Address As String'... then the class can give the variable whatever value is assigned during the execution of procedures.
@@ -45,13 +45,11 @@ Public Class Contacts
         rtb.Text += BeginFileXml() & vbCr
     End Sub
     Public Function BeginFileXml() As String
-        Dim rtb As String = "<Contacts>" & vbCr & _
-                            "<Type>" & Types.Contacts & "</Type>" & vbCr
-        Return rtb
+        Return "<Contacts>" & vbCr & _
+               "<Type>" & Types.Contacts & "</Type>" & vbCr
     End Function
     Public Function BeginFileXaml() As String
-        Dim rtb As String = "<FlowDocument xmlns=""http://schemas.microsoft.com/winfx/2006/xaml/presentation"">" & vbCr
-        Return rtb
+        Return "<FlowDocument xmlns=""http://schemas.microsoft.com/winfx/2006/xaml/presentation"">" & vbCr
     End Function
 
     ''' <summary>
@@ -75,14 +73,11 @@ Public Class Contacts
     End Sub
 
     ''' <summary>
-    ''' Appends the current fields to Me.rtb as one Contact element under the given id. The local
-    ''' rtb is the element, not the buffer.
+    ''' Appends the current fields to rtb as one Contact element under the given id.
     ''' </summary>
     Public Sub WriteData(ByVal id As String)
         Me.ID = id
-        Dim rtb As XElement
-        rtb = MakeDataXml(Me.ID, PrevID, Name, Surname, Email1, Email2, Email3, Title, Tel1, Tel2)
-        Me.rtb.Text += rtb.ToString & vbCr
+        rtb.Text += MakeDataXml(Me.ID, PrevID, Name, Surname, Email1, Email2, Email3, Title, Tel1, Tel2).ToString & vbCr
     End Sub
 
     ''' <summary>
@@ -163,13 +158,11 @@ Public Class Contacts
 <Counter>
     <Count><%= Count %></Count>
 </Counter>
-        Dim rtb As String = CountXml.ToString & vbCr & _
-                            "</Contacts>"
-        Return rtb
+        Return CountXml.ToString & vbCr & _
+               "</Contacts>"
     End Function
     Public Function EndFileXaml() As String
-        Dim rtb As String = "</FlowDocument>"
-        Return rtb
+        Return "</FlowDocument>"
     End Function
     Public Sub EndFileXml(ByVal Box As RichTextBox, ByVal Count As String)
         Box.Text += EndFileXml(Count)
@@ -350,10 +343,9 @@ Public Class Contacts
                 rtb.Text += ContactXml.ToString & vbCr
             Loop
             ' After the loop ID equals the stored count, so the count written is unchanged.
-            Dim tempID As String = ID
             Dim CountXml As XElement =
                 <Counter>
-                    <Count><%= tempID %></Count>
+                    <Count><%= ID %></Count>
                 </Counter>
             rtb.Text += CountXml.ToString & vbCr & _
                                 "</Contacts>"
@@ -601,10 +593,9 @@ b
         WriteData(ID)
         ' The count written is the new highest ID. The loops elsewhere treat it as both the number
         ' of records and the last ID.
-        Dim tempID As String = ID
         Dim CountXml As XElement =
             <Counter>
-                <Count><%= tempID %></Count>
+                <Count><%= ID %></Count>
             </Counter>
         rtb.Text += CountXml.ToString & vbCr & _
                             "</Contacts>"

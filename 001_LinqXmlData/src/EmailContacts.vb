@@ -142,13 +142,12 @@ Public Class EmailContacts
         Dim TempFile As XElement
         TempFile = XElement.Load(Address)
 
-        Dim ConAddress, Final As XElement
+        Dim ConAddress As XElement
         ConAddress = _                                          ''Accessing Count
             <Root><%= From el In TempFile.Elements("Counter").Elements("Count") _
             Select el %></Root>
 
-        Final = ConAddress
-        Return Final
+        Return ConAddress
 
     End Function
 

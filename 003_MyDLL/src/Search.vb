@@ -25,8 +25,8 @@ Public Class Search
                            </xml>
 
         ' The report is assembled as plain text here, then parsed and rewritten at the end.
-        Dim obj As New RichTextBox
-        obj.Text += "<search>" & vbCr & "<Type>Search</Type>" & vbCr
+        Dim report As New RichTextBox
+        report.Text += "<search>" & vbCr & "<Type>Search</Type>" & vbCr
         ' Numbers matched files from 1 in enumeration order; each number becomes that result's id
         ' attribute.
         Dim cntr As Integer = 0
@@ -57,13 +57,13 @@ Public Class Search
                                         Select lvl7
                                     %>
                                 </result>
-            obj.Text += x.ToString & vbCr
+            report.Text += x.ToString & vbCr
         Next
-        obj.Text += "</search>"
+        report.Text += "</search>"
         ' Append False overwrites any file already at SaveLocation. With no matches, the report
         ' still holds the search and Type elements.
-        My.Computer.FileSystem.WriteAllText(SaveLocation, obj.Text, False)
-        obj.Dispose()
+        My.Computer.FileSystem.WriteAllText(SaveLocation, report.Text, False)
+        report.Dispose()
         Dim chck As XElement
         ' Loading throws if the written text is not well-formed XML. Writing chck.ToString back
         ' replaces the vbCr breaks with indented formatting.
@@ -89,8 +89,8 @@ Public Class Search
                                <Modified><%= file.LastWriteTime %></Modified>
                            </xml>
 
-        Dim obj As New RichTextBox
-        obj.Text += "<search>" & vbCr & "<Type>Search</Type>" & vbCr
+        Dim report As New RichTextBox
+        report.Text += "<search>" & vbCr & "<Type>Search</Type>" & vbCr
         Dim cntr As Integer = 0
         For Each el In files
             cntr += 1
@@ -117,11 +117,11 @@ Public Class Search
                                         Select lvl7
                                     %>
                                 </result>
-            obj.Text += x.ToString & vbCr
+            report.Text += x.ToString & vbCr
         Next
-        obj.Text += "</search>"
-        My.Computer.FileSystem.WriteAllText(SaveLocation, obj.Text, False)
-        obj.Dispose()
+        report.Text += "</search>"
+        My.Computer.FileSystem.WriteAllText(SaveLocation, report.Text, False)
+        report.Dispose()
         Dim chck As XElement
         chck = XElement.Load(SaveLocation)
         My.Computer.FileSystem.WriteAllText(SaveLocation, chck.ToString, False)

@@ -3,9 +3,7 @@ Namespace MyDLL
 Public Class Utils
 
     Public Function ReadAllText(ByVal file As String)
-        dim k =My.Computer.FileSystem.ReadAllText(file)
-        return k
-        
+        Return My.Computer.FileSystem.ReadAllText(file)
     End Function
     ''' <summary>
     ''' With append False, any existing content of file is replaced by text.
