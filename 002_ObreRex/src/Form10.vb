@@ -1,4 +1,3 @@
-Imports LinqXmlData.LinqXmlData
 Public Class Form10
     Public FormAdd As Boolean = True
     Dim xmldoc As New MyDLL.Document
@@ -421,10 +420,10 @@ b
 
             RichTextBox1.Clear()
 
-            Dim xmlPara = <Root><%= From el In doc.Elements("Author") Select el %></Root>
+            Dim xmlAuthor = <Root><%= From el In doc.Elements("Author") Select el %></Root>
             ' Converting the wrapper to String joins the text of all Author elements. It gives an
             ' empty string when there are none.
-            Dim author As String = xmlPara
+            Dim author As String = xmlAuthor
             Dim xmlTitle = <Root><%= From el In doc.Elements("Title") Select el %></Root>
             Dim title As String = xmlTitle
 
@@ -437,20 +436,20 @@ b
 
                 ' Ids are compared as text with i.ToString, so an id of "01" never matches
                 ' paragraph 1.
-                Dim xclickb = <Root><%= From el In doc.Elements("Paragraph").Elements("ShowHead") Where CStr(el.Attribute("id")) = i.ToString Select el %></Root>
-                Dim showHead As String = xclickb
+                Dim xmlShowHead = <Root><%= From el In doc.Elements("Paragraph").Elements("ShowHead") Where CStr(el.Attribute("id")) = i.ToString Select el %></Root>
+                Dim showHead As String = xmlShowHead
                 If showHead = "Checked" Then
-                    Dim xbullet = <Root><%= From el In doc.Elements("Paragraph").Elements("Heading") Where CStr(el.Attribute("id")) = i.ToString Select el %></Root>
-                    Dim heading As String = xbullet
+                    Dim xmlHeading = <Root><%= From el In doc.Elements("Paragraph").Elements("Heading") Where CStr(el.Attribute("id")) = i.ToString Select el %></Root>
+                    Dim heading As String = xmlHeading
                     RichTextBox1.Text = RichTextBox1.Text & heading & vbCr & vbCr
                 End If
 
-                Dim xcontent = <Root><%= From el In doc.Elements("Paragraph").Elements("Content") Where CStr(el.Attribute("id")) = i.ToString Select el %></Root>
-                Dim content As String = xcontent
+                Dim xmlContent = <Root><%= From el In doc.Elements("Paragraph").Elements("Content") Where CStr(el.Attribute("id")) = i.ToString Select el %></Root>
+                Dim content As String = xmlContent
                 RichTextBox1.Text = RichTextBox1.Text & content & vbCr & vbCr
 
-                Dim xclickc = <Root><%= From el In doc.Elements("Paragraph").Elements("XMLinclude") Where CStr(el.Attribute("id")) = i.ToString Select el %></Root>
-                If xclickc = "Checked" Then
+                Dim xmlInclude = <Root><%= From el In doc.Elements("Paragraph").Elements("XMLinclude") Where CStr(el.Attribute("id")) = i.ToString Select el %></Root>
+                If xmlInclude = "Checked" Then
                     Dim xmlFolder = <Root><%= From el In doc.Elements("Paragraph").Elements("XMLfolder") Where CStr(el.Attribute("id")) = i.ToString Select el %></Root>
                     Dim xfolder As String = xmlFolder
                     Dim xmlName = <Root><%= From el In doc.Elements("Paragraph").Elements("XMLname") Where CStr(el.Attribute("id")) = i.ToString Select el %></Root>
@@ -476,8 +475,8 @@ b
                     End Try
                 End If
 
-                Dim xclickd = <Root><%= From el In doc.Elements("Paragraph").Elements("TXTinclude") Where CStr(el.Attribute("id")) = i.ToString Select el %></Root>
-                If xclickd = "Checked" Then
+                Dim txtInclude = <Root><%= From el In doc.Elements("Paragraph").Elements("TXTinclude") Where CStr(el.Attribute("id")) = i.ToString Select el %></Root>
+                If txtInclude = "Checked" Then
                     Dim txtFolder = <Root><%= From el In doc.Elements("Paragraph").Elements("TXTfolder") Where CStr(el.Attribute("id")) = i.ToString Select el %></Root>
                     Dim xfolder As String = txtFolder
                     Dim txtName = <Root><%= From el In doc.Elements("Paragraph").Elements("TXTname") Where CStr(el.Attribute("id")) = i.ToString Select el %></Root>

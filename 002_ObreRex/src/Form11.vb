@@ -8,33 +8,28 @@ Public Class Form11
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         'Writes the data to the RichTextBox1. Data needs to be updated to the XML form
-        Dim XML1 As String = TextBox7.Text
+        Dim Quote As String = TextBox7.Text
         Dim Month As String = ComboBox1.SelectedItem
         Dim Year As String = TextBox1.Text
 
         'CheckBox writes the file or not.
         If CheckBox1.Checked = True Then
-            Dim XDatem1 As XElement
-            Dim XDatem2 As XElement
             Dim XDatem As XElement = <Date>
                                          <Month><%= Month %></Month>
                                          <Year><%= Year %></Year>
                                      </Date>
-            XDatem1 = XDatem
             ' The root is opened as plain text because it stays open until End File appends the
             ' Counter and the closing tag. The Month and Year written here are what LoadData reads
             ' back from the root's own Date element.
-            Form1.RichTextBox1.Text += "<Appointments>" & vbCr & "<Type>Appointments</Type>" & vbCr & XDatem1.ToString & vbCr
+            Form1.RichTextBox1.Text += "<Appointments>" & vbCr & "<Type>Appointments</Type>" & vbCr & XDatem.ToString & vbCr
         End If
         If CheckBox2.Checked = True Then
-            Dim XDayr2 As XElement
-            Dim XDatem As XElement = <Paragraph FontFamily="Arial" FontSize="20pt">
+            Dim XTitle As XElement = <Paragraph FontFamily="Arial" FontSize="20pt">
                 Appointments for <%= Month %> , <%= Year %>
             </Paragraph>
-            XDayr2 = XDatem
             ' The Paragraph and List elements are written without a namespace, so they take the
             ' FlowDocument's default namespace once the whole text is parsed.
-            Form1.RichTextBox2.Text += "<FlowDocument xmlns=" & XML1 & "http://schemas.microsoft.com/winfx/2006/xaml/presentation" & XML1 & ">" & vbCr & XDayr2.ToString & vbCr
+            Form1.RichTextBox2.Text += "<FlowDocument xmlns=" & Quote & "http://schemas.microsoft.com/winfx/2006/xaml/presentation" & Quote & ">" & vbCr & XTitle.ToString & vbCr
         End If
     End Sub
 
@@ -45,16 +40,12 @@ Public Class Form11
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         'Counter. Always has to be the last in the loop.
         Dim Amount As String = TextBox6.Text
-        Dim XDatem1 As XElement
-        Dim XDayr2 As XElement
         If CheckBox1.Checked = True Then
-            Dim XDatem2 As XElement
-            Dim XDatem As XElement = <Counter>
+            Dim XCount As XElement = <Counter>
                                          <Count><%= Amount %></Count>
                                      </Counter>
 
-            XDatem1 = XDatem
-            Form1.RichTextBox1.Text += XDatem1.ToString & vbCr & "</Appointments>"
+            Form1.RichTextBox1.Text += XCount.ToString & vbCr & "</Appointments>"
         End If
         If CheckBox2.Checked = True Then
             Form1.RichTextBox2.Text += "</FlowDocument>"
@@ -97,10 +88,8 @@ Public Class Form11
         End If
         If CheckBox1.Checked = True Then
             Dim XDay As XElement
-            Dim XDayr1 As XElement
-            Dim XDayr2 As XElement
 
-            XDayr1 = <Day>
+            XDay = <Day>
                          <%= <Date id=<%= Amount %>><%= Dateem %></Date> %>
                          <Entries>
                              <%= <Tim1 id=<%= Amount %>><%= Tim1 %></Tim1> %>
@@ -116,11 +105,10 @@ Public Class Form11
                          </Entries>
                      </Day>
 
-            XDay = XDayr1
             Form1.RichTextBox1.Text = Form1.RichTextBox1.Text & XDay.ToString & vbCr
         End If
         If CheckBox2.Checked = True Then
-            Dim XDayr2, XDayr3 As XElement
+            Dim XDayr2 As XElement
             XDayr2 = <List FontFamily="Arial" FontSize="11pt">
                          <ListItem>
                              <Paragraph><%= "ID:" %><%= Amount %></Paragraph>
@@ -144,8 +132,7 @@ Public Class Form11
                              <Paragraph><%= Tim5 %><%= " : " %><%= App5 %></Paragraph>
                          </ListItem>
                      </List>
-            XDayr3 = XDayr2
-            Form1.RichTextBox2.Text = Form1.RichTextBox2.Text & XDayr3.ToString & vbCr
+            Form1.RichTextBox2.Text = Form1.RichTextBox2.Text & XDayr2.ToString & vbCr
         End If
 
     End Sub
@@ -248,8 +235,7 @@ Public Class Form11
             Dim qu15 = From el In xelx.Elements("Counter").Elements("Count") Select el
             Dim XElem15 As XElement = New XElement("Root", From el In qu15 Select el)
             Count = XElem15
-            Dim Dat15 As String = Count
-            Label7.Text = "There are " & Dat15 & " record(s) in the XML file"
+            Label7.Text = "There are " & Count & " record(s) in the XML file"
         Catch
             MsgBox("No file has been loaded.")
         End Try

@@ -32,65 +32,57 @@ Public Class Form18
             Dim SearchDoc As XElement = XElement.Load(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\XMLO\search.t.xml")
             ' An unknown ID yields empty strings; a duplicated ID concatenates the values of every
             ' match.
-            Dim id_query = <Root><%= From el In SearchDoc.Elements("result") Where CStr(el.Attribute("id")) = FileID Select el.Elements("FullName") %></Root>
             Dim name_query = <Root><%= From el In SearchDoc.Elements("result") Where CStr(el.Attribute("id")) = FileID Select el.Elements("Name") %></Root>
             Dim dr_query = <Root><%= From el In SearchDoc.Elements("result") Where CStr(el.Attribute("id")) = FileID Select el.Elements("Directory") %></Root>
             Dim ext_query = <Root><%= From el In SearchDoc.Elements("result") Where CStr(el.Attribute("id")) = FileID Select el.Elements("Extension") %></Root>
-            Dim FullName As String = CStr(id_query)
             Dim Name As String = CStr(name_query)
             Dim DR As String = CStr(dr_query)
             Dim DRx As String = DR & "\"
             Dim Ext As String = CStr(ext_query)
             ' With an empty result no branch matches, so nothing opens and no message appears.
             If Ext = ".xml" Then
-                Dim FullNamex As String = Name
                 ' Example: "report.t.xml" splits to report, t, xml; "data.xml" to data, xml. A
                 ' name with more dots matches neither branch.
-                Dim O_Array() As String = FullNamex.Split(".")
-                Dim Namex As String = O_Array(0)
-                Dim DRxx As String = DRx
-                If O_Array(1) = "xml" Then
+                Dim NameParts() As String = Name.Split(".")
+                Dim Namex As String = NameParts(0)
+                If NameParts(1) = "xml" Then
                     Form1.CheckBox1.CheckState = CheckState.Checked
                     Form1.CheckBox7.CheckState = CheckState.Checked
                     Form1.TextBox3.Text = Namex
-                    Form1.TextBox7.Text = DRxx
+                    Form1.TextBox7.Text = DRx
                     ' Closing the default instances first means the next access builds fresh
                     ' forms.
                     Form13.Close()
                     Form14.Close()
                     Form1.Open()
-                ElseIf O_Array(1) = "t" Then
+                ElseIf NameParts(1) = "t" Then
                     Form13.Close()
                     Form14.Close()
                     Form13.Show()
                     Form13.CheckBox7.CheckState = CheckState.Checked
                     Form13.TextBox3.Text = Namex
-                    Form13.TextBox7.Text = DRxx
+                    Form13.TextBox7.Text = DRx
                     Form13.Open()
                 End If
             ElseIf Ext = ".rtf" Then
-                Dim FullNamex As String = Name
-                Dim O_Array() As String = FullNamex.Split(".")
-                Dim Namex As String = O_Array(0)
-                Dim DRxx As String = DRx
+                Dim NameParts() As String = Name.Split(".")
+                Dim Namex As String = NameParts(0)
                 Form13.Close()
                 Form14.Close()
                 Form10.Show()
                 Form10.CheckBox7.CheckState = CheckState.Checked
                 Form10.TextBox3.Text = Namex
-                Form10.TextBox7.Text = DRxx
+                Form10.TextBox7.Text = DRx
                 Form10.OpenRtf()
             ElseIf Ext = ".txt" Then
-                Dim FullNamex As String = Name
-                Dim O_Array() As String = FullNamex.Split(".")
-                Dim Namex As String = O_Array(0)
-                Dim DRxx As String = DRx
+                Dim NameParts() As String = Name.Split(".")
+                Dim Namex As String = NameParts(0)
                 Form13.Close()
                 Form14.Close()
                 Form10.Show()
                 Form10.CheckBox7.CheckState = CheckState.Checked
                 Form10.TextBox3.Text = Namex
-                Form10.TextBox7.Text = DRxx
+                Form10.TextBox7.Text = DRx
                 Form10.OpenTxt()
             End If
         Catch ex As Exception

@@ -7,7 +7,6 @@ Public Class Form2
     Dim ContactsClass As New LinqXmlData.Contacts
 
     Public Sub BeginFile()
-        Dim Dif_Form As String = TextBox7.Text
         If CheckBox1.Checked = True Then
             ContactsClass.BeginFileXml(Form1.RichTextBox1)
         End If
@@ -56,8 +55,7 @@ Public Class Form2
         End Try
     End Sub
 
-    Public Sub EndFile(ByVal IDBox As String)
-        Dim Count As String = IDBox
+    Public Sub EndFile(ByVal Count As String)
         If CheckBox1.Checked = True Then
             ' Only the XML output receives the record count.
             ContactsClass.EndFileXml(Form1.RichTextBox1, Count)
@@ -154,7 +152,6 @@ Public Class Form2
             ' The counter element is converted to an Integer from its text. A missing or
             ' non-numeric count fails here and is caught below.
             Count = XDocEl
-            Dim Dif_Form As String = TextBox7.Text
             Dim Title As String
             Form13.RichTextBox1.Text = Form13.RichTextBox1.Text + "<Contacts>" + vbCr + "<Type>Email Contacts</Type>" + vbCr
 
@@ -193,8 +190,7 @@ Public Class Form2
             Dim Counter = <Counter>
                               <Count><%= IDNumber %></Count>
                           </Counter>
-            Dim XDocCount = Counter
-            Form13.RichTextBox1.Text = Form13.RichTextBox1.Text + XDocCount.ToString + vbCr + "</Contacts>"
+            Form13.RichTextBox1.Text = Form13.RichTextBox1.Text + Counter.ToString + vbCr + "</Contacts>"
         Catch ex As Exception
             MsgBox("Processing Failed!")
         End Try
@@ -283,9 +279,8 @@ Public Class Form2
                 Dim Counter = <Counter>
                                   <Count><%= IDNumber %></Count>
                               </Counter>
-                Dim XDocCount = Counter
 
-                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + XDocCount.ToString + vbCr + "</Contacts>"
+                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + Counter.ToString + vbCr + "</Contacts>"
                 Form1.Save()
                 Form1.Open()
                 Nav.GoToLast(TextBox6, Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
@@ -343,9 +338,8 @@ Public Class Form2
                 Dim Counter = <Counter>
                                   <Count><%= XDocEls %></Count>
                               </Counter>
-                Dim XDocCount = Counter
 
-                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + XDocCount.ToString + vbCr + "</Contacts>"
+                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + Counter.ToString + vbCr + "</Contacts>"
                 Form1.Save()
                 Form1.Open()
                 TextBox6.Text = IDNumber

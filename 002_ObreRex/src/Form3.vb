@@ -6,14 +6,12 @@ Public Class Form3
     Private Nav As New MyDLL.RecordNav
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim A As String = TextBox7.Text
-        Dim B As String()
+        Dim Quote As String = TextBox7.Text
         If CheckBox1.Checked = True Then
             Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + "<Passwords>" + vbCr + "<Type>Passwords</Type>" + vbCr
         End If
         If CheckBox2.Checked = True Then
-            B = New String() {Form1.RichTextBox2.Text, "<FlowDocument xmlns=", A, "http://schemas.microsoft.com/winfx/2006/xaml/presentation", A, ">" + vbCr}
-            Form1.RichTextBox2.Text = String.Concat(B)
+            Form1.RichTextBox2.Text = Form1.RichTextBox2.Text + "<FlowDocument xmlns=" + Quote + "http://schemas.microsoft.com/winfx/2006/xaml/presentation" + Quote + ">" + vbCr
         End If
 
 
@@ -23,8 +21,7 @@ Public Class Form3
         Dim ID As String = TextBox6.Text
         If CheckBox1.Checked = True Then
             Dim doc As New XElement("Counter", New XElement("Count", ID))
-            Dim A As XElement = doc
-            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + A.ToString() + vbCr + "</Passwords>"
+            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + doc.ToString() + vbCr + "</Passwords>"
         End If
         If CheckBox2.Checked = True Then
             Form1.RichTextBox2.Text = Form1.RichTextBox2.Text + "</FlowDocument>"
@@ -42,21 +39,19 @@ Public Class Form3
         End If
         If CheckBox1.Checked = True Then
             Dim doc As New XElement("Service", New XElement("Site", New XAttribute("id", ID), ServiceSite))
-            doc.Add((New XElement("Username", New XAttribute("id", ID), UserN)))
-            doc.Add((New XElement("Password", New XAttribute("id", ID), Pass)))
-            Dim A As XElement = doc
-            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + A.ToString() + vbCr
+            doc.Add(New XElement("Username", New XAttribute("id", ID), UserN))
+            doc.Add(New XElement("Password", New XAttribute("id", ID), Pass))
+            Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + doc.ToString() + vbCr
         End If
         If CheckBox2.Checked = True Then
 
             Dim doc As New XElement("List", New XAttribute("FontFamily", "Arial"))
-            doc.Add((New XAttribute("FontSize", "11pt")))
-            doc.Add((New XElement("ListItem", New XElement("Paragraph", "ID:", ID))))
-            doc.Add((New XElement("ListItem", New XElement("Paragraph", "Service\Site:", ServiceSite))))
-            doc.Add((New XElement("ListItem", New XElement("Paragraph", "Username:", UserN))))
-            doc.Add((New XElement("ListItem", New XElement("Paragraph", "Password:", Pass))))
-            Dim A As XElement = doc
-            Form1.RichTextBox2.Text = Form1.RichTextBox2.Text + A.ToString() + vbCr
+            doc.Add(New XAttribute("FontSize", "11pt"))
+            doc.Add(New XElement("ListItem", New XElement("Paragraph", "ID:", ID)))
+            doc.Add(New XElement("ListItem", New XElement("Paragraph", "Service\Site:", ServiceSite)))
+            doc.Add(New XElement("ListItem", New XElement("Paragraph", "Username:", UserN)))
+            doc.Add(New XElement("ListItem", New XElement("Paragraph", "Password:", Pass)))
+            Form1.RichTextBox2.Text = Form1.RichTextBox2.Text + doc.ToString() + vbCr
 
         End If
     End Sub
@@ -154,7 +149,7 @@ Public Class Form3
             Dim i As Integer
             Form13.Show()
             CheckBox3.CheckState = CheckState.Unchecked
-            TextBox6.Text = CInt(0)
+            TextBox6.Text = 0
             i = CInt(TextBox6.Text)
 
 
@@ -162,7 +157,6 @@ Public Class Form3
             Dim columns As XElement
             columns = New XElement("Root", From el In doc.Elements("Counter").Elements("Count") Select el)
             Dim RecordCount As Integer = columns
-            Dim A As String = TextBox7.Text
             Form13.RichTextBox1.Text = Form13.RichTextBox1.Text + "<Passwords>" + vbCr + "<Type>Passwords</Type>" + vbCr
 
             While i <> RecordCount
@@ -175,15 +169,13 @@ Public Class Form3
                 Dim Pass As String = TextBox3.Text
 
                 Dim doc2 As New XElement("Service", New XAttribute("id", i), New XElement("Site", ServiceSite))
-                doc2.Add((New XElement("Username", UserN)))
-                doc2.Add((New XElement("Password", Pass)))
-                Dim B As XElement = doc2
-                Form13.RichTextBox1.Text = Form13.RichTextBox1.Text + B.ToString() + vbCr
+                doc2.Add(New XElement("Username", UserN))
+                doc2.Add(New XElement("Password", Pass))
+                Form13.RichTextBox1.Text = Form13.RichTextBox1.Text + doc2.ToString() + vbCr
             End While
             Dim ID2 As String = TextBox6.Text
             Dim doc3 As New XElement("Counter", New XElement("Count", ID2))
-            Dim C As XElement = doc3
-            Form13.RichTextBox1.Text = Form13.RichTextBox1.Text + C.ToString() + vbCr + "</Passwords>"
+            Form13.RichTextBox1.Text = Form13.RichTextBox1.Text + doc3.ToString() + vbCr + "</Passwords>"
         Catch ex As Exception
             MsgBox("Processing Failed!")
         End Try
@@ -204,18 +196,14 @@ Public Class Form3
                 Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + "<Passwords>" + vbCr + "<Type>Passwords</Type>" + vbCr
                 TextBox8.Text = F
                 Transcribe()
-                Dim P As String = TextBox6.Text
-                P = TextBox6.Text
-                A = CInt(P)
+                A = CInt(TextBox6.Text)
                 A = A + 1
-                P = CStr(A)
-                TextBox6.Text = P
+                TextBox6.Text = A
                 LoadData()
                 WriteData()
                 Dim Str As String = TextBox6.Text
                 Dim doc2 As New XElement("Counter", New XElement("Count", Str))
-                Dim B As XElement = doc2
-                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + B.ToString() + vbCr + "</Passwords>"
+                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + doc2.ToString() + vbCr + "</Passwords>"
                 Form1.Save()
                 Form1.Open()
                 Nav.GoToLast(TextBox6, Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
@@ -243,19 +231,18 @@ Public Class Form3
                 TextBox6.Text = "0"
                 LoadData()
                 Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + "<Passwords>" + vbCr + "<Type>Passwords</Type>" + vbCr
-                TextBox8.Text = (CInt(A) - 1)
+                TextBox8.Text = A - 1
                 Transcribe()
-                Dim Text As String
+                Dim SaveText As String
 
-                Text = My.Computer.FileSystem.ReadAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\XMLO\temp.txt")
-                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + vbCr + Text
+                SaveText = My.Computer.FileSystem.ReadAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\XMLO\temp.txt")
+                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + vbCr + SaveText
                 TextBox6.Text = A
                 TextBox8.Text = F
                 Transcribe()
 
                 Dim doc2 As New XElement("Counter", New XElement("Count", F))
-                Dim B As XElement = doc2
-                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + B.ToString() + vbCr + "</Passwords>"
+                Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + doc2.ToString() + vbCr + "</Passwords>"
                 Form1.Save()
                 Form1.Open()
                 TextBox6.Text = CStr(A)

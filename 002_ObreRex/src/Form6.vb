@@ -8,8 +8,8 @@ Public Class Form6
     Dim Types As New LinqXmlData.Types
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' Dec comes from TextBox7, which starts as a double quote, and wraps the xmlns value.
-        Dim Dec As String = TextBox7.Text
+        ' Quote comes from TextBox7, which starts as a double quote, and wraps the xmlns value.
+        Dim Quote As String = TextBox7.Text
 
         If CheckBox1.Checked = True Then
             ' The Type text is what File > Data Editor matches to open this form.
@@ -20,7 +20,7 @@ Public Class Form6
         End If
         If CheckBox2.Checked = True Then
             Dim XHead As XElement = <Paragraph FontFamily="Arial" FontSize="20pt"><%= Types.Petrol %></Paragraph>
-            Form1.RichTextBox2.Text += "<FlowDocument xmlns=" & Dec & "http://schemas.microsoft.com/winfx/2006/xaml/presentation" & Dec & ">" & vbCr & XHead.ToString & vbCr
+            Form1.RichTextBox2.Text += "<FlowDocument xmlns=" & Quote & "http://schemas.microsoft.com/winfx/2006/xaml/presentation" & Quote & ">" & vbCr & XHead.ToString & vbCr
         End If
     End Sub
 

@@ -11,7 +11,7 @@ Public Class Form7
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Opens the root; it stays open until End File appends the Counter and the closing tag.
 
-        Dim Dec As String = TextBox7.Text
+        Dim Quote As String = TextBox7.Text
 
         If CheckBox1.Checked Then
             Form1.RichTextBox1.Text += "<Stock>" & ControlChars.Cr & "<Type>Stock Taking</Type>" & ControlChars.Cr
@@ -20,8 +20,8 @@ Public Class Form7
         If CheckBox2.Checked Then
 
             Dim XamlEle As XElement = <Paragraph FontFamily="Arial" FontSize="20pt">Stock Taking: Item Transactions</Paragraph>
-            ' Dec comes from TextBox7, which starts as a double quote, and wraps the xmlns value.
-            Form1.RichTextBox2.Text = Form1.RichTextBox2.Text & "<FlowDocument xmlns=" & Dec & "http://schemas.microsoft.com/winfx/2006/xaml/presentation" & Dec & ">" & ControlChars.Cr & XamlEle.ToString & ControlChars.Cr
+            ' Quote comes from TextBox7, which starts as a double quote, and wraps the xmlns value.
+            Form1.RichTextBox2.Text = Form1.RichTextBox2.Text & "<FlowDocument xmlns=" & Quote & "http://schemas.microsoft.com/winfx/2006/xaml/presentation" & Quote & ">" & ControlChars.Cr & XamlEle.ToString & ControlChars.Cr
 
         End If
 

@@ -14,7 +14,7 @@ Public Class Form9
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Purpose of this button is to write a start tag, which I'm basically doing by writing a personal name for each dataconfiguration
 
-        Dim Dec As String = TextBox7.Text
+        Dim Quote As String = TextBox7.Text
         Dim Owner As String = TextBox1.Text
 
         If CheckBox1.Checked Then 'Here is the xml writing part I started with labeling a name then proceded to add the data to fit into that data.
@@ -26,8 +26,8 @@ Public Class Form9
 
             Dim XamlEle As XElement = <Paragraph FontFamily="Arial" FontSize="20pt">
                 Account History: Transactions for <%= Owner %></Paragraph>
-            ' Dec comes from TextBox7, which starts as a double quote, and wraps the xmlns value.
-            Form1.RichTextBox2.Text = Form1.RichTextBox2.Text & "<FlowDocument xmlns=" & Dec & "http://schemas.microsoft.com/winfx/2006/xaml/presentation" & Dec & ">" & ControlChars.Cr & XamlEle.ToString & ControlChars.Cr
+            ' Quote comes from TextBox7, which starts as a double quote, and wraps the xmlns value.
+            Form1.RichTextBox2.Text = Form1.RichTextBox2.Text & "<FlowDocument xmlns=" & Quote & "http://schemas.microsoft.com/winfx/2006/xaml/presentation" & Quote & ">" & ControlChars.Cr & XamlEle.ToString & ControlChars.Cr
 
         End If
 
@@ -285,7 +285,6 @@ Public Class Form9
             Dim rerun4 As String = ""
             Dim rerun5 As String = ""
             Dim rerun6 As String = "" 'All this rerun data is actually the data that has been imputed.
-            Dim dec As String = ""
             i = TextBox6.Text 'Catches the text and places into a normal number variable from a  text to get the count
 
             Dim XmlData As XElement = XElement.Load(Form1.TextBox7.Text & Form1.TextBox3.Text & ".xml")  'Load the document
@@ -296,7 +295,6 @@ Public Class Form9
 
             'Cheating at it's finest...
             'Starting Tag
-            dec = TextBox7.Text
             rerun5 = TextBox1.Text
             Dim OwnerEle As XElement = <Owner><%= rerun5 %></Owner>
             ' The start tag, the Counter and the closing tag are always written. Form13's text is
