@@ -84,10 +84,10 @@ Public Class Form3
             ' The box only draws the password hidden, so the text written back is still the password.
             TextBox3.PasswordChar = If(CheckBox4.Checked, "*"c, ControlChars.NullChar)
 
-            Dim C As XElement = New XElement("Root", From el In doc.Elements("Counter").Elements("Count") Select el)
-            Dim L As String = C
+            Dim CountXml As XElement = New XElement("Root", From el In doc.Elements("Counter").Elements("Count") Select el)
+            Dim Count As String = CountXml
 
-            Label7.Text = "There are " + L + " record(s) in the XML file"
+            Label7.Text = "There are " + Count + " record(s) in the XML file"
 
         Catch ex As Exception
             MsgBox("No file has been loaded.")
@@ -182,27 +182,23 @@ Public Class Form3
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        Dim A As Integer
         CheckBox3.CheckState = CheckState.Unchecked
         If CheckBox1.Checked = True Then
             Try
                 Dim doc As XElement = XElement.Load(Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
                 Dim columns As XElement
                 columns = New XElement("root", From el In doc.Elements("Counter").Elements("Count") Select el)
-                Dim F As String = columns
+                Dim RecordCount As String = columns
                 Form1.RichTextBox1.Clear()
                 TextBox6.Text = "0"
                 LoadData()
                 Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + "<Passwords>" + vbCr + "<Type>Passwords</Type>" + vbCr
-                TextBox8.Text = F
+                TextBox8.Text = RecordCount
                 Transcribe()
-                A = CInt(TextBox6.Text)
-                A = A + 1
-                TextBox6.Text = A
+                TextBox6.Text = CInt(TextBox6.Text) + 1
                 LoadData()
                 WriteData()
-                Dim Str As String = TextBox6.Text
-                Dim doc2 As New XElement("Counter", New XElement("Count", Str))
+                Dim doc2 As New XElement("Counter", New XElement("Count", TextBox6.Text))
                 Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + doc2.ToString() + vbCr + "</Passwords>"
                 Form1.Save()
                 Form1.Open()
@@ -221,31 +217,31 @@ Public Class Form3
                 Dim doc As XElement = XElement.Load(Form1.TextBox7.Text + Form1.TextBox3.Text + ".xml")
                 Dim columns As XElement
                 columns = New XElement("root", From el In doc.Elements("Counter").Elements("Count") Select el)
-                Dim F As String = columns
+                Dim RecordCount As String = columns
                 Form1.RichTextBox1.Clear()
                 WriteData()
-                Dim A As Integer = CInt(TextBox6.Text)
+                Dim IDNumber As Integer = CInt(TextBox6.Text)
 
                 My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\XMLO\temp.txt", Form1.RichTextBox1.Text, False)
                 Form1.RichTextBox1.Clear()
                 TextBox6.Text = "0"
                 LoadData()
                 Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + "<Passwords>" + vbCr + "<Type>Passwords</Type>" + vbCr
-                TextBox8.Text = A - 1
+                TextBox8.Text = IDNumber - 1
                 Transcribe()
                 Dim SaveText As String
 
                 SaveText = My.Computer.FileSystem.ReadAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\XMLO\temp.txt")
                 Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + vbCr + SaveText
-                TextBox6.Text = A
-                TextBox8.Text = F
+                TextBox6.Text = IDNumber
+                TextBox8.Text = RecordCount
                 Transcribe()
 
-                Dim doc2 As New XElement("Counter", New XElement("Count", F))
+                Dim doc2 As New XElement("Counter", New XElement("Count", RecordCount))
                 Form1.RichTextBox1.Text = Form1.RichTextBox1.Text + doc2.ToString() + vbCr + "</Passwords>"
                 Form1.Save()
                 Form1.Open()
-                TextBox6.Text = CStr(A)
+                TextBox6.Text = CStr(IDNumber)
                 LoadData()
             Catch ex As Exception
                 MsgBox("Processing Failed!")

@@ -242,11 +242,11 @@ Public Class Form7
             CheckBox3.CheckState = CheckState.Unchecked
             TextBox6.Text = 0
             Dim i, y As Integer
-            Dim rerun As String = ""
-            Dim rerun2 As String = ""
-            Dim rerun3 As String = ""
-            Dim rerun4 As String = ""
-            Dim rerun5 As String = ""
+            Dim Date_u As String = ""
+            Dim Item_u As String = ""
+            Dim Added_u As String = ""
+            Dim Removed_u As String = ""
+            Dim Balance_u As String = ""
             i = TextBox6.Text
 
             Dim XmlData As XElement = XElement.Load(Form1.TextBox7.Text & Form1.TextBox3.Text & ".xml")
@@ -265,28 +265,28 @@ Public Class Form7
 
                 LoadData()
 
-                rerun = TextBox2.Text
-                rerun2 = TextBox3.Text
-                rerun3 = TextBox4.Text
-                rerun4 = TextBox5.Text
-                rerun5 = TextBox9.Text
+                Date_u = TextBox2.Text
+                Item_u = TextBox3.Text
+                Added_u = TextBox4.Text
+                Removed_u = TextBox5.Text
+                Balance_u = TextBox9.Text
 
                 ' Unlike WriteData, the id goes on Transaction rather than on each child.
                 Dim X = _
                     <Transaction id=<%= i %>>
-                        <Dat><%= rerun %></Dat>
-                        <Item><%= rerun2 %></Item>
-                        <Add><%= rerun3 %></Add>
-                        <Remove><%= rerun4 %></Remove>
-                        <Balance><%= rerun5 %></Balance>
+                        <Dat><%= Date_u %></Dat>
+                        <Item><%= Item_u %></Item>
+                        <Add><%= Added_u %></Add>
+                        <Remove><%= Removed_u %></Remove>
+                        <Balance><%= Balance_u %></Balance>
                     </Transaction>
                 Form13.RichTextBox1.Text += X.ToString & ControlChars.Cr
 
             End While
 
             Dim Data_Imputed As String = TextBox6.Text
-            Dim X10 = <Counter><Count><%= Data_Imputed %></Count></Counter>
-            Form13.RichTextBox1.Text += X10.ToString & ControlChars.Cr & "</Stock>"
+            Dim XCount = <Counter><Count><%= Data_Imputed %></Count></Counter>
+            Form13.RichTextBox1.Text += XCount.ToString & ControlChars.Cr & "</Stock>"
 
         Catch ex As Exception
             MsgBox("Processing Failed!")

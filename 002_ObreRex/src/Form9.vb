@@ -279,12 +279,12 @@ Public Class Form9
             TextBox6.Text = 0
             LoadData()
             Dim i, y As Integer
-            Dim rerun As String = ""
-            Dim rerun2 As String = ""
-            Dim rerun3 As String = ""
-            Dim rerun4 As String = ""
-            Dim rerun5 As String = ""
-            Dim rerun6 As String = "" 'All this rerun data is actually the data that has been imputed.
+            Dim Date_u As String = ""
+            Dim DoT As String = ""
+            Dim By_u As String = ""
+            Dim Added_u As String = ""
+            Dim Removed_u As String = ""
+            Dim Balance_u As String = "" 'All this data is actually the data that has been imputed.
             i = TextBox6.Text 'Catches the text and places into a normal number variable from a  text to get the count
 
             Dim XmlData As XElement = XElement.Load(Form1.TextBox7.Text & Form1.TextBox3.Text & ".xml")  'Load the document
@@ -295,8 +295,7 @@ Public Class Form9
 
             'Cheating at it's finest...
             'Starting Tag
-            rerun5 = TextBox1.Text
-            Dim OwnerEle As XElement = <Owner><%= rerun5 %></Owner>
+            Dim OwnerEle As XElement = <Owner><%= TextBox1.Text %></Owner>
             ' The start tag, the Counter and the closing tag are always written. Form13's text is
             ' appended to, not cleared, so each press adds another Account.
             Form13.RichTextBox1.Text += "<Account>" & ControlChars.Cr & "<Type>Accounting</Type>" & ControlChars.Cr & OwnerEle.ToString & ControlChars.Cr
@@ -309,30 +308,30 @@ Public Class Form9
 
                 LoadData()
 
-                rerun = TextBox2.Text
-                rerun2 = ComboBox1.SelectedItem
-                rerun3 = TextBox3.Text
-                rerun4 = TextBox4.Text
-                rerun5 = TextBox5.Text
-                rerun6 = TextBox9.Text
+                Date_u = TextBox2.Text
+                DoT = ComboBox1.SelectedItem
+                By_u = TextBox3.Text
+                Added_u = TextBox4.Text
+                Removed_u = TextBox5.Text
+                Balance_u = TextBox9.Text
 
                 ' Unlike WriteData, the id goes on Transaction rather than on each child.
                 Dim X = _
                     <Transaction id=<%= i %>>
-                        <Dat><%= rerun %></Dat>
-                        <Type><%= rerun2 %></Type>
-                        <Person><%= rerun3 %></Person>
-                        <Add><%= rerun4 %></Add>
-                        <Remove><%= rerun5 %></Remove>
-                        <Balance><%= rerun6 %></Balance>
+                        <Dat><%= Date_u %></Dat>
+                        <Type><%= DoT %></Type>
+                        <Person><%= By_u %></Person>
+                        <Add><%= Added_u %></Add>
+                        <Remove><%= Removed_u %></Remove>
+                        <Balance><%= Balance_u %></Balance>
                     </Transaction>
                 Form13.RichTextBox1.Text += X.ToString & ControlChars.Cr
 
             End While
 
             Dim Data_Imputed As String = TextBox6.Text
-            Dim X10 = <Counter><Count><%= Data_Imputed %></Count></Counter>
-            Form13.RichTextBox1.Text += X10.ToString & ControlChars.Cr & "</Account>"
+            Dim XCount = <Counter><Count><%= Data_Imputed %></Count></Counter>
+            Form13.RichTextBox1.Text += XCount.ToString & ControlChars.Cr & "</Account>"
 
         Catch ex As Exception
             MsgBox("Processing Failed!")
