@@ -1,17 +1,10 @@
-using Microsoft.VisualBasic.CompilerServices;
-
 namespace MyDLL
 {
-[DesignerGenerated]
 public class UserControl1 : System.Windows.Forms.UserControl
 {
     [System.Diagnostics.DebuggerNonUserCode]
     public UserControl1()
     {
-        lock (__ENCList)
-        {
-            __ENCList.Add(new System.WeakReference(this));
-        }
         this.InitializeComponent();
     }
 
@@ -64,27 +57,8 @@ public class UserControl1 : System.Windows.Forms.UserControl
         ResumeLayout(false);
     }
 
-    private System.ComponentModel.IContainer components;
+    private System.ComponentModel.IContainer components = null;
 
-    [System.Runtime.CompilerServices.AccessedThroughProperty("RichTextBox1")]
-    private System.Windows.Forms.RichTextBox _RichTextBox1;
-
-    internal virtual System.Windows.Forms.RichTextBox RichTextBox1
-    {
-        [System.Diagnostics.DebuggerNonUserCode]
-        get
-        {
-            return _RichTextBox1;
-        }
-
-        [System.Diagnostics.DebuggerNonUserCode]
-        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
-        set
-        {
-            _RichTextBox1 = value;
-        }
-    }
-
-    private static System.Collections.Generic.List<System.WeakReference> __ENCList = new System.Collections.Generic.List<System.WeakReference>();
+    internal System.Windows.Forms.RichTextBox RichTextBox1;
 }
 }
