@@ -577,14 +577,14 @@ b
         ' ID and the fields on the new record. With a count of 4 the file ends up with records 1
         ' to 5 and a count of 5.
         Me.Address = Address
-        Dim Val As String = LoadCount(Me.Address)
+        Dim FileCount As String = LoadCount(Me.Address)
         ID = 0
         LoadData(ID, Me.Address)
         rtb.Clear()
         rtb.Text += "<Contacts>" & vbCr & _
                             "<Type>" & Types.Contacts & "</Type>" & vbCr
-        Trans = Val
-        ' Copies records 1 to Val and leaves ID equal to Val.
+        Trans = FileCount
+        ' Copies records 1 to FileCount and leaves ID equal to FileCount.
         Transcribe(ID + 1, Trans, Me.Address)
         ID += 1
         ' No element carries the new ID yet, so this load returns empty strings and the new record
@@ -610,7 +610,7 @@ b
     ''' </summary>
     Public Sub SaveRecord(ByVal Address As String)
         Me.Address = Address
-        Dim Val As String = LoadCount(Me.Address)
+        Dim FileCount As String = LoadCount(Me.Address)
         rtb.Clear()
         ' The edited record is turned into text first because the LoadData calls below overwrite
         ' every public field. The text is parked in a temporary file until its place in the file
@@ -636,13 +636,13 @@ b
         Dim Res As String = My.Computer.FileSystem.ReadAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\XMLO\temp.txt")
         rtb.Text += vbCr & Res
         ID = tmpID
-        Trans = Val
+        Trans = FileCount
         ' Copies the records after the edited one. When ID equals the count the range is empty.
         Transcribe(ID + 1, Trans, Me.Address)
         ' The count is unchanged, since no record is added or removed.
         Dim CountXml As XElement =
             <Counter>
-                <Count><%= Val %></Count>
+                <Count><%= FileCount %></Count>
             </Counter>
         rtb.Text += CountXml.ToString & vbCr & _
                             "</Contacts>"
