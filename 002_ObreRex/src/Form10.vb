@@ -594,8 +594,7 @@ b
     ''' </summary>
     Private Function DocField(ByVal records As IEnumerable(Of XElement), ByVal name As String, ByVal i As Integer) As String
         Dim xfield = <Root><%= From el In records.Elements(name) Where CStr(el.Attribute("id")) = i.ToString Select el %></Root>
-        Dim field As String = xfield
-        Return field
+        Return CStr(xfield)
     End Function
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
